@@ -1,0 +1,6 @@
+''' <summary>
+''' Form with nothing beyond its designer defaults.
+''' </summary>
+Public Class contabilidadPrivatix
+
+End Class

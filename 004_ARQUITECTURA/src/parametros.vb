@@ -1,0 +1,10 @@
+Imports CAD.Base.conexiones
+Public Class parametros
+    Dim oCad As New ClassDatos
+
+    Public Sub New()
+        oCad.Database = "VARIOS"
+        Dim oDs As DataSet = oCad.iSqlConsulta("SELECT * FROM PARAMETROS")
+    End Sub
+
+End Class

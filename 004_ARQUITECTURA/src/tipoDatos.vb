@@ -1,0 +1,11 @@
+''' <summary>
+''' Members take implicit values 0 to 4 in order, so reordering changes them.
+''' </summary>
+Public Enum tipoDatos
+
+    texto
+    numero
+    fecha
+    esdecimal
+    fechaSql
+End Enum

@@ -1,0 +1,8 @@
+Option Explicit On
+
+
+
+Partial Class spd
+    Partial Class medicamentosDataTable
+    End Class
+End Class
