@@ -175,7 +175,7 @@ namespace general.utilidades
             int cantPsw=0;
 
 
-            // Only ASCII letters are counted, in either case. For example, "aB312" passes (3
+            // Only ASCII letters are counted, in either case. For example, "aBc12" passes (3
             // letters, 2 digits), while "ab12" fails because it has only 2 letters.
             cantPsw = upper.Matches(pwd).Count;
             cantPsw = cantPsw + lower.Matches(pwd).Count;
@@ -195,5 +195,14 @@ namespace general.utilidades
     }
 
 
+
+    public class cadena
+    {
+        // El texto rellenado con espacios, o cortado, hasta exactamente n caracteres (para alinear columnas).
+        public static string rpad(string texto, int n)
+        {
+            return texto.PadRight(n).Substring(0, n);
+        }
+    }
 
 }

@@ -3,9 +3,9 @@
 ''' </summary>
 Public Enum tipoDatos
 
-    texto
-    numero
-    fecha
-    esdecimal
-    fechaSql
+    tdTexto
+    tdNumericoEntero
+    tdFecha
+    tdNumericoDecimal
+    tdFechaSql
 End Enum
