@@ -2,5 +2,5 @@
 # Builds every part and runs every test under Mono, Xvfb and the es-ES culture.
 set -euo pipefail
 cd "$(dirname "$0")"
-export LANG=es_ES.UTF-8 LC_ALL=es_ES.UTF-8
+export LANG=es_ES.UTF-8
 xvfb-run -a dotnet test milaDex.slnx
