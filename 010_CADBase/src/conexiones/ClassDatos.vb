@@ -729,10 +729,10 @@ Public Class ClassDatos
 
     Private Sub obtieneDatosConexionSingletone()
 
-        ' Copies the settings only while existeInstancia is False. When it does, it overwrites the
+        ' Copies the settings only when a ClassSingeltoneCAD instance exists; then it overwrites the
         ' server, database, user and password set through the properties. autentificacionSql is
         ' not taken from it.
-        If Not ClassSingeltoneCAD.existeInstancia Then
+        If ClassSingeltoneCAD.existeInstancia Then
 
             Dim ldatosConexion = ClassSingeltoneCAD.instancia
 
