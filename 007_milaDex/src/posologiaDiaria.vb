@@ -106,9 +106,8 @@ Public Class posologiaDiaria
         cNoche.Value = eReg("pos_cant_noche")
         ' This picker holds the end date of the schedule ("Valido hasta"), not its start.
         cFechaINicio.Value = eReg("POS_FECHA_fin")
-        ' Read by column position, not by name, so the column order of the loaded row matters. "S"
-        ' means kept out of the blister, so the box is unchecked.
-        Select Case eReg.ItemArray(12)
+        ' "S" means kept out of the blister, so the box is unchecked.
+        Select Case eReg("POS_FUERA_SPD")
             Case "S"
                 cIncluirBlister.Checked = False
             Case "N"
