@@ -56,11 +56,11 @@ Public Class SendMailGmail
     'Credenciales de la cuenta
     Client.Credentials = New NetworkCredential("batch.sender@mail.example", "<PASSWORD>")
     'Defino el puerto
-    Client.Port = 587
+    Client.Port = My.MySettings.Default.puertoSmtp
     'Direccion del smtp
-    Client.Host = "smtp.gmail.com"
+    Client.Host = My.MySettings.Default.servidorSmtp
     ' Port 587 starts in plain text; this makes the client upgrade with STARTTLS before sending
     ' credentials.
-    Client.EnableSsl = True
+    Client.EnableSsl = My.MySettings.Default.sslSmtp
   End Sub
 End Class

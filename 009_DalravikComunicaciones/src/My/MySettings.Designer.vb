@@ -17,5 +17,32 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.gmail.com")> _
+        Public ReadOnly Property servidorSmtp() As String
+            Get
+                Return CType(Me("servidorSmtp"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("587")> _
+        Public ReadOnly Property puertoSmtp() As Integer
+            Get
+                Return CType(Me("puertoSmtp"), Integer)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")> _
+        Public ReadOnly Property sslSmtp() As Boolean
+            Get
+                Return CType(Me("sslSmtp"), Boolean)
+            End Get
+        End Property
     End Class
 End Namespace
