@@ -231,7 +231,7 @@ Public Class frmPrincipal
         serial = dec.validarLicencia("SPD", ultimoServer)
         nivel = serial
 
-        If serial.Equals("0") Then
+        If serial.Equals("0") Or serial.Equals("-0") Then
             cBotonAgrupaciones.Enabled = False
             cBotonUsuarios.Enabled = False
             cBotonConsultas.Enabled = False
