@@ -1,3 +1,4 @@
+using System;
 using general.utilidades;
 using Xunit;
 
@@ -29,6 +30,14 @@ namespace general.Tests
             Assert.True(usuarios.validaPswELMEVIK("aBc12"));
             Assert.False(usuarios.validaPswELMEVIK("ab12"));
             Assert.False(usuarios.validaPswELMEVIK("abc1"));
+        }
+
+        [Fact]
+        public void cmdAddMapeaUnaUnidadYRechazaMapearlaOtraVez()
+        {
+            var unidad = new unidadRed { localName = "Q:", remoteName = @"\\servidor\recurso$" };
+            Assert.Equal("Q:", unidad.cmdAdd("clave", "usuario"));
+            Assert.Equal("Error: 85", Assert.Throws<Exception>(() => unidad.cmdAdd("clave", "usuario")).Message);
         }
     }
 }
