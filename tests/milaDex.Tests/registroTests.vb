@@ -1,0 +1,72 @@
+Imports System.Net.Sockets
+
+''' <summary>
+''' Points UTILITIES' licence client at the stand-in as app.config says, and starts the stand-in
+''' (stubs/licencias/servidor.py) on 127.0.0.1:8089 unless it is already running.
+''' </summary>
+Public Class servidorLicencias
+    Implements IDisposable
+    Private proceso As Process
+
+    Public Sub New()
+        ' Mono's settings provider reads the entry assembly's .config, and the test host has none: app.config's value is applied here.
+        Dim ajustes = CType(GetType(UTILITIES.HardDisk).Assembly.GetType("UTILITIES.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
+        For Each s As Configuration.SettingElement In CType(Configuration.ConfigurationManager.GetSection("applicationSettings/UTILITIES.My.MySettings"), Configuration.ClientSettingsSection).Settings
+            ajustes(s.Name) = s.Value.ValueXml.InnerText
+        Next
+        If escucha() Then Return
+        proceso = Process.Start("/usr/bin/python3", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "servidor.py") & """ 8089")
+        For i = 1 To 50
+            If escucha() Then Return
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
+    Private Shared Function escucha() As Boolean
+        Try
+            Using c As New TcpClient("127.0.0.1", 8089)
+                Return True
+            End Using
+        Catch ex As SocketException
+            Return False
+        End Try
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If proceso IsNot Nothing Then proceso.Kill()
+    End Sub
+End Class
+
+Public Class registroTests
+    Implements IClassFixture(Of servidorLicencias)
+
+    ' Shows the registration dialog as the program does, picks offline (code) or online (name), types the text, clicks OK.
+    Private Shared Function aceptar(sinConexion As Boolean, texto As String, ByRef resultado As DialogResult) As List(Of String)
+        Dim frm As New UTILITIES.registro With {.app = "SPD", .titulo = "milaDex", .niveles = {"Gratuita", "Basica", "Gold"}}
+        frm.Show()
+        CType(frm.Controls.Find(If(sinConexion, "rNoConexion", "rConexion"), True)(0), RadioButton).Checked = True
+        frm.Controls.Find(If(sinConexion, "tCodigoLicencia", "tNombre"), True)(0).Text = texto
+        Using d As New Dialogos()
+            CType(frm.Controls.Find("OK_Button", True)(0), Button).PerformClick()
+            resultado = frm.DialogResult
+            frm.Close()
+            Return d.textos
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub registroSinConexionPideCodigoYRechazaUnoNoValido()
+        Dim r As DialogResult
+        Assert.Equal({"Introduzca un código de licencia"}, aceptar(True, "", r))
+        Assert.Equal({"Código de validación no válido"}, aceptar(True, "ABCD1234", r))
+        Assert.NotEqual(DialogResult.OK, r)
+    End Sub
+
+    <Fact>
+    Public Sub registroEnLineaPideNombreYElServidorRechaza()
+        Dim r As DialogResult
+        Assert.Equal({"Introduzca un nombre para el registro online"}, aceptar(False, "", r))
+        Assert.Equal({"Código de validación no válido"}, aceptar(False, "Farmacia Central", r))
+        Assert.NotEqual(DialogResult.OK, r)
+    End Sub
+End Class
