@@ -20,12 +20,7 @@ Public Module Correo
 
     ''' <summary>Points My.Settings at the stand-in and starts it unless one listens; it ends itself after 60 s without connections.</summary>
     Public Sub Arrancar()
-        ' Mono's My.Settings read the entry assembly's .config only, and xunit's test domain has no
-        ' entry assembly: the values this project's app.config gives are copied in.
-        Dim ajustes = CType(GetType(Dalravik.Comunicaciones.SendMailGmail).Assembly.GetType("Dalravik.Comunicaciones.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        For Each s As SettingElement In CType(ConfigurationManager.GetSection("applicationSettings/Dalravik.Comunicaciones.My.MySettings"), ClientSettingsSection).Settings
-            ajustes(s.Name) = Convert.ChangeType(s.Value.ValueXml.InnerText, ajustes.Properties(s.Name).PropertyType)
-        Next
+        Ajustes.aplicar(GetType(Dalravik.Comunicaciones.SendMailGmail))
         If Escucha() Then Return
         Dim dir = AppDomain.CurrentDomain.BaseDirectory
         Do Until File.Exists(Path.Combine(dir, "stubs/smtp/servidor.py"))

@@ -9,11 +9,7 @@ Public Class servidorLicencias
     Private proceso As Process
 
     Public Sub New()
-        ' Mono's settings provider reads only the entry assembly's .config; the test host has no entry assembly, so app.config's value is applied here.
-        Dim ajustes = CType(GetType(UTILITIES.HardDisk).Assembly.GetType("UTILITIES.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.SettingsBase)
-        For Each s As Configuration.SettingElement In CType(Configuration.ConfigurationManager.GetSection("applicationSettings/UTILITIES.My.MySettings"), Configuration.ClientSettingsSection).Settings
-            ajustes(s.Name) = s.Value.ValueXml.InnerText
-        Next
+        Ajustes.aplicar(GetType(UTILITIES.HardDisk))
         If escucha() Then Return
         proceso = Process.Start("/usr/bin/python3", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "servidor.py") & """ 8089")
         For i = 1 To 50
