@@ -126,7 +126,7 @@ Public Class frmPrincipal
                 If Not System.IO.Directory.Exists(carpeta) Then
                     System.IO.Directory.CreateDirectory(carpeta)
                 End If
-                Dim ftp As New Dalravik.Comunicaciones.FTPclient("ftp.example", "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim ftp As New Dalravik.Comunicaciones.FTPclient(My.Settings.servidorFTP, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 ftp.Download("data/miladex.mdb", carpeta & fichero, False)
                 ftp = Nothing
             End If

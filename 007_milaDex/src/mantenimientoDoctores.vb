@@ -2,7 +2,7 @@ Public Class mantenimientoDoctores
     Inherits milaDex.controlBase
     Private Sub mantenimientoDoctores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.oNegocio = New negocio.tablasAuxiliaresCN
-        With Me.oNegocio
+        With CType(Me.oNegocio, negocio.tablasAuxiliaresCN)
             Me.DataGridView1.AutoGenerateColumns = False
             Me.DataGridView1.DataSource = .listaId(1).Tables(0)
         End With
@@ -41,7 +41,7 @@ Public Class mantenimientoDoctores
 
                     ' The grid is rebound to a fresh list before refusing, and the exception is
                     ' caught below, which logs it and shows its message.
-                    With Me.oNegocio
+                    With CType(Me.oNegocio, negocio.tablasAuxiliaresCN)
                         Me.DataGridView1.AutoGenerateColumns = False
                         Me.DataGridView1.DataSource = .listaId(1).Tables(0)
                     End With
