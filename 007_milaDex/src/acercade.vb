@@ -4,6 +4,6 @@ Public Class acercade
     Public version As String = ""
 
     Private Sub acercade_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        lblVersion.Text = "Versión " & version
+        lblVersion.Text = version
     End Sub
 End Class

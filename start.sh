@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Starts milaDex under Mono with its stand-ins (stubs/) on this machine. Run from a desktop
+# session or with DISPLAY set (e.g. under Xvfb). The program's files live in run/.
+set -euo pipefail
+cd "$(dirname "$0")"
+EXE=007_milaDex/src/bin/Debug/net48/milaDex.exe
+[ -f "$EXE" ] || dotnet build milaDex.slnx
+mkdir -p run/ftp/data
+# The database the FTP stand-in hands out on first start (made from the schema).
+[ -f run/ftp/data/miladex.mdb ] || sqlite3 run/ftp/data/miladex.mdb < 007_milaDex/src/miladex.sql
+# FTP stand-in (stubs/ftp/servidor.py), 127.0.0.1:2121 as milaDex.exe.config says.
+if ! (exec 3<>/dev/tcp/127.0.0.1/2121) 2>/dev/null; then
+  /usr/bin/python3 stubs/ftp/servidor.py run/ftp 2121 > run/ftp.log 2>&1 &
+  sleep 1
+fi
+cd run
+# The program keeps its database in the folder "c:\MILADEX\" under run/ (downloaded on first start).
+export LANG=es_ES.UTF-8 LC_ALL=es_ES.UTF-8
+exec mono ../$EXE
