@@ -17,7 +17,7 @@ static class consola
             try { Console.WriteLine(nombre + ": " + trabajo()); return true; }
             catch (Exception ex) { Console.WriteLine(nombre + ": ERROR " + ex.Message); return false; }
         };
-        Console.WriteLine("usuarios.ValidatePassword(\"Ab12!?xy\"): " + usuarios.ValidatePassword("AbC12!?xy"));
+        Console.WriteLine("usuarios.ValidatePassword(\"AbC12!?xy\"): " + usuarios.ValidatePassword("AbC12!?xy"));
         Console.WriteLine("usuarios.ValidatePassword(\"abcdefgh\"): " + usuarios.ValidatePassword("abcdefgh"));
         Console.WriteLine("usuarios.validaPswELMEVIK(\"aBc12\"): " + usuarios.validaPswELMEVIK("aBc12"));
         Console.WriteLine("usuarios.validaPswELMEVIK(\"ab12\"): " + usuarios.validaPswELMEVIK("ab12"));
