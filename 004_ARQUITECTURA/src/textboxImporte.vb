@@ -13,6 +13,8 @@ Public Class textboxImporte
         Set(ByVal value As Decimal)
             ' ToInt32 truncates toward zero, so -3.75 shows "-3"; beyond Int32 range it throws.
             txtEntero.Text = Decimal.ToInt32(value).ToString
+            ' Between -1 and 0 the truncated integer drops the sign, so the box keeps it as "-0".
+            If value < 0 And value > -1 Then txtEntero.Text = "-0"
             If ((value - Decimal.ToInt32(value)) * 100).ToString.Length < 2 Then
                 txtDecimales.Text = "00"
             Else
