@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 
 Public Class programaTests
     ' Starts the FTP stand-in (stubs/ftp/servidor.py) on a free port, serving raiz.
-    Private Shared Function servidorFtp(raiz As String, ByRef puerto As Integer) As Process
+    Friend Shared Function servidorFtp(raiz As String, ByRef puerto As Integer) As Process
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start() : puerto = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory

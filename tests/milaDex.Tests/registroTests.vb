@@ -5,17 +5,20 @@ Imports System.Net.Sockets
 ''' (stubs/licencias/servidor.py) on 127.0.0.1:8089 unless it is already running.
 ''' </summary>
 Public Class servidorLicencias
-    Implements IDisposable
-    Private proceso As Process
+    Private Shared proceso As Process
 
     Public Sub New()
         Ajustes.aplicar(GetType(UTILITIES.HardDisk))
-        If escucha() Then Return
-        proceso = Process.Start("/usr/bin/python3", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "servidor.py") & """ 8089")
-        For i = 1 To 50
-            If escucha() Then Return
-            Threading.Thread.Sleep(100)
-        Next
+        SyncLock GetType(servidorLicencias)
+            If proceso IsNot Nothing OrElse escucha() Then Return
+            ' One stand-in for every test class, ended with the test domain.
+            proceso = Process.Start("/usr/bin/python3", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "servidor.py") & """ 8089")
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proceso.Kill()
+            For i = 1 To 50
+                If escucha() Then Return
+                Threading.Thread.Sleep(100)
+            Next
+        End SyncLock
     End Sub
 
     Private Shared Function escucha() As Boolean
@@ -27,10 +30,6 @@ Public Class servidorLicencias
             Return False
         End Try
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If proceso IsNot Nothing Then proceso.Kill()
-    End Sub
 End Class
 
 Public Class registroTests
