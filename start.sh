@@ -13,7 +13,16 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/2121) 2>/dev/null; then
   /usr/bin/python3 stubs/ftp/servidor.py run/ftp 2121 > run/ftp.log 2>&1 &
   sleep 1
 fi
+# Licence server stand-in (stubs/licencias/servidor.py, always refuses) on 127.0.0.1:8089.
+if ! (exec 3<>/dev/tcp/127.0.0.1/8089) 2>/dev/null; then
+  /usr/bin/python3 stubs/licencias/servidor.py 8089 > run/licencias.log 2>&1 &
+fi
+# SMTP stand-in (stubs/smtp/servidor.py) on 127.0.0.1:2525: error reports and requests land in run/correo.
+if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
+  /usr/bin/python3 stubs/smtp/servidor.py run/correo 2525 > run/correo.log 2>&1 &
+fi
+sleep 1
 cd run
 # The program keeps its database in the folder "c:\MILADEX\" under run/ (downloaded on first start).
-export LANG=es_ES.UTF-8 LC_ALL=es_ES.UTF-8
+export LANG=es_ES.UTF-8
 exec mono ../$EXE
