@@ -220,6 +220,8 @@ Public Class posologiaDiaria
                     ePosologia.fechaIni = mNegocio.decideDia(mFechaInicial, ePosologia.periodicidad)
                 End If
                 mNegocio.actualiza(ePosologia)
+                ' The control now stands for the row written (a new row has the highest id).
+                idPosolojia = If(ePosologia.id = 0, mNegocio.objetoDatos.iSqlConsulta("SELECT MAX(POS_ID) FROM POSOLOJIA").Tables(0).Rows(0)(0), ePosologia.id)
                 guardar = True
                 mPosolojiaGrabada = True
             End If

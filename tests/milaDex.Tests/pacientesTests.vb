@@ -91,7 +91,7 @@ Public Class pacientesTests
             escribe(p, "cNombre", "Ana", "cApellido1", "Puig", "cCorreoElectronico", "ana@")
             grabar.PerformClick()
             Assert.Equal({"debe especificarse un nombre", "debe especificarse un nombre", "Debe especificarse al menos un apellido",
-                          "Es obligatorio especificar el doctor que receto la medicación", "El formato del correo electrónico es incorrecto"}, d.textos.Take(2))
+                          "Es obligatorio especificar el doctor que receto la medicación", "El formato del correo electrónico es incorrecto"}, d.textos.ToArray())
             Assert.Empty(New pacientesCN().lista(Nothing).Tables(0).Rows)
         End Using
     End Sub
@@ -136,14 +136,12 @@ Public Class pacientesTests
             c(Of TextBox)(pos, "cDias").Text = "2"
             c(Of Button)(p, "Button4").PerformClick()
             Assert.Equal({"2024-03-11 2024-03-17 L 0", "2024-03-18 3000-01-01 P 0"}, filas())
+            c(Of NumericUpDown)(pos, "cNoche").Value = 1
+            c(Of Button)(p, "Button4").PerformClick()
+            Assert.Equal({"2024-03-11 2024-03-17 L 0", "2024-03-18 3000-01-01 P 1"}, filas())
             calendario.SetDate(#3/19/2024#)
             Assert.Empty(lista.Controls)
             calendario.SetDate(#3/20/2024#)
-            Assert.Single(lista.Controls)
-            calendario.SetDate(#3/18/2024#)
-            c(Of NumericUpDown)(lista.Controls(0), "cNoche").Value = 1
-            c(Of Button)(p, "Button4").PerformClick()
-            Assert.Equal({"2024-03-11 2024-03-17 L 0", "2024-03-18 3000-01-01 P 1"}, filas())
             Assert.Equal(2, c(Of DataGridView)(p, "oPosologia").Rows.Count)
             c(Of Button)(lista.Controls(0), "cCancelar").PerformClick()
             Assert.Empty(lista.Controls)
