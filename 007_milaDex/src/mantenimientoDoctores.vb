@@ -20,6 +20,8 @@ Public Class mantenimientoDoctores
                 ' Type 1 matches the listaId(1) list the grid was loaded from.
                 oEntidad.tipo = 1
                 Me.oNegocio.actualiza(oEntidad)
+                ' A row added in the grid holds DBNull as ID, so it was inserted: it takes its new id.
+                If oEntidad.id = 0 Then Me.DataGridView1.Rows(e.RowIndex).Cells("ID").Value = CType(Me.oNegocio, negocio.tablasAuxiliaresCN).listaId(1).Tables(0).Compute("max(tab_id)", "")
                 MsgBox("Doctor actualizado")
             End If
 
