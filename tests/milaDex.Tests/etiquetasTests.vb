@@ -1,0 +1,45 @@
+Imports System.Drawing.Printing
+Imports milaDex.negocio
+Imports milaDex.Entidades
+
+' Needs a CUPS printer (the PDF printer stand-in, README): without one Mono's PrintDialog says "No printers are installed." and cancels.
+<Collection("basedatos")>
+Public Class etiquetasTests
+    Implements IClassFixture(Of servidorLicencias)
+
+    <Fact>
+    Public Sub buscaLosPacientesConPosologiaEImprimeSusEtiquetas()
+        Using f = Principal.abrir(), d As New Dialogos(), reloj As New Timer With {.Interval = 50}
+            Call New tablasAuxiliaresCN().actualiza(New tablasAuxiliaresCE With {.tipo = 1, .descripcion = "Dra. Puig", .codAux = ""})
+            Call New farmaciaCN().actualiza(New FarmaciaCE With {.nombre = "Farmacia Puig", .telefono = "931234567", .direccion = "C/ Major, 1"})
+            For Each nombre In {"Ana", "Berta"}
+                Call New pacientesCN().actualiza(New pacienteCE With {.nombre = nombre, .apellido1 = "Puig", .apellido2 = "Soler", .codigoPostal = "08001", .Poblacion = "Barcelona", .Provincia = "Barcelona", .activo = True, .doctor = 1})
+            Next
+            Call New medicamentosCN().actualiza(New medicamentosCE With {.descripcion = "Ibuprofeno 600"})
+            Call New posologiaCN().actualiza(New posologiaCE With {.idPaciente = 1, .medicamento = 1, .periodicidad = "E", .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantManyana = 1, .fueraBlister = "N"})
+            Principal.miembro(Of ToolStripMenuItem)(f, "EtiquetasTorvetixToolStripMenuItem").PerformClick()
+            Dim c = f.Controls.Find("TableLayoutPanel1", True)(0).Controls.OfType(Of milaDex.impresionEtiquetas).Single()
+            Principal.miembro(Of DateTimePicker)(c, "oDteFecha").Value = #3/6/2024#
+            Principal.miembro(Of Button)(c, "oBtnBuscar").PerformClick()
+            Dim lista = Principal.miembro(Of DataGridView)(c, "oGrdLista"), etiquetas = Principal.miembro(Of PrintDocument)(c, "etiquetas")
+            Assert.Equal({"Puig Soler, Ana"}, lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NOMBRE_COMPLETO").Value))
+            ' The print dialog (a form on Mono) is accepted with its own OK button; each label's sheet is closed.
+            Dim fichas As New List(Of Integer)
+            AddHandler reloj.Tick, Sub()
+                                       For Each v In Application.OpenForms.Cast(Of Form).ToList()
+                                           If v.GetType().Name = "DialogForm" Then CType(v.AcceptButton, Button).PerformClick()
+                                           If TypeOf v Is milaDex.impresionFichaEtiquetas Then fichas.Add(CType(v, milaDex.impresionFichaEtiquetas).idEtiqueta) : v.Close()
+                                       Next
+                                   End Sub
+            reloj.Start()
+            etiquetas.PrintController = New PreviewPrintController()
+            Principal.miembro(Of Button)(c, "Button1").PerformClick()
+            Assert.Single(CType(etiquetas.PrintController, PreviewPrintController).GetPreviewPageInfo())
+            Assert.Equal({"Ha finalizado la impresión de etiquetas, coloque papel blanco para la ficha de las etiquetas. Aparecera una pantalla de impresión por etiqueta."}, d.textos)
+            Assert.Empty(lista.Rows)
+            Dim spd = New etiquetasCN().loadPorId(New etiquetasCN().actualizaSpd(1, #3/4/2024#)).Tables(0).Rows(0)
+            Assert.Equal({CInt(spd("SPD_ID"))}, fichas)
+            Assert.Equal(Date.Today, spd("SPD_FECHA"))
+        End Using
+    End Sub
+End Class
