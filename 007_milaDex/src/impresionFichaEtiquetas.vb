@@ -10,7 +10,7 @@ Public Class impresionFichaEtiquetas
   Dim prnFuente As Font = New Font("Courier New", 8)
   Dim prnFuenteTitulo As Font = New Font("Courier New", 8, FontStyle.Bold)
   Const COL_DIA As Integer = 4
-  Const COL_TOMA As Integer = 28
+  Const COL_TOMA As Integer = 22
 
   Private Sub impresionFichaEtiquetas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
     Try

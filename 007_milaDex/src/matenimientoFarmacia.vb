@@ -28,6 +28,8 @@ Public Class matenimientoFarmacia
                     cDireccion.Text = dr.Item("TAB_DESCRIPCION")
             End Select
         Next
+        ' The stored values just loaded are no unsaved changes.
+        frmCtrl.ActivaControlCambios()
     End Sub
 #End Region
 

@@ -84,6 +84,10 @@ Public Class mantenimientosTests
             Assert.Equal({"Farmacia Puig", "931234567", "C/ Major, 1"}, {"cNombre", "cTelefono", "cDireccion"}.Select(Function(n) Principal.miembro(Of TextBox)(c, n).Text))
             Dim farmacia = New tablasAuxiliaresCN().loadFarmacia()
             Assert.Equal({"Farmacia Puig", "931234567", "C/ Major, 1"}, {farmacia.nombre, farmacia.telefono, farmacia.direccion})
+            ' Loaded values are no unsaved changes: leaving the screen asks nothing.
+            Dim avisos = d.textos.Count
+            abre(f, "cBotonDoctores")
+            Assert.Equal(avisos, d.textos.Count)
         End Using
     End Sub
 End Class
