@@ -134,6 +134,8 @@ Public Class matenimientoMedicamentos
                 Dim oEntidad As New milaDex.Entidades.medicamentosCE()
                 ' Setting the property loads the record and enables Delete and Save.
                 idMedicamento = CInt(eBuscar.valorRetornado)
+                ' The loaded values are no unsaved changes.
+                Me.frmCtrl.ActivaControlCambios()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)

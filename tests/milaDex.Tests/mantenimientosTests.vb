@@ -62,6 +62,7 @@ Public Class mantenimientosTests
             reloj.Start()
             Principal.miembro(Of Button)(m, "cBuscar").PerformClick()
             Assert.Equal("Redonda", Principal.miembro(Of TextBox)(m, "cApariencia").Text)
+            Assert.False(m.frmCtrl.hayCambios)
             Principal.miembro(Of Button)(m, "cBorrar").PerformClick()
             Assert.Equal("Se ha borrado el medicamento correctamente.", d.textos.Last())
             Assert.Equal(0, New medicamentosCN().lista(Nothing).Tables(0).Rows.Count)
