@@ -21,6 +21,8 @@ fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
   /usr/bin/python3 stubs/smtp/servidor.py run/correo 2525 > run/correo.log 2>&1 &
 fi
+# PDF printer stand-in (stubs/cups/arrancar.sh) for the labels.
+stubs/cups/arrancar.sh
 sleep 1
 cd run
 # The program keeps its database in the folder "c:\MILADEX\" under run/ (downloaded on first start).

@@ -4,4 +4,5 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export LANG=es_ES.UTF-8
 stubs/mariadb/arrancar.sh
+stubs/cups/arrancar.sh
 xvfb-run -a dotnet test milaDex.slnx
