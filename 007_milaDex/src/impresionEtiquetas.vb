@@ -123,6 +123,8 @@ Public Class impresionEtiquetas
 
   Private Sub etiquetas_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles etiquetas.PrintPage
     Try
+      ' Mono's DrawString takes page units (hundredths of an inch) as points: scaled as on Windows.
+      If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
       ' Every page, not only the first, starts at the slot chosen in etiquetaInicial, which the
       ' designer limits to 1 to 4.
       prnPuntEtiqueta = Convert.ToInt32(etiquetaInicial.Value)
@@ -262,9 +264,10 @@ Public Class impresionEtiquetas
     Dim idPSciente As Integer = 0
     If oGrdLista.Rows.Count > 0 Then
       ' Row 0 is removed once read, so each search result can be printed only once. The search
-      ' must be run again to reprint.
-      idPSciente = oGrdLista.Rows(0).Cells("PAC_ID").Value
-      oGrdLista.Rows.Remove(oGrdLista.Rows(0))
+      ' must be run again to reprint. It is read and removed in the bound table, which the grid follows.
+      Dim tabla As DataTable = oGrdLista.DataSource
+      idPSciente = tabla.Rows(0)("PAC_ID")
+      tabla.Rows.RemoveAt(0)
     End If
     Return idPSciente
   End Function

@@ -45,6 +45,8 @@ Public Class impresionFichaEtiquetas
   End Function
 
   Private Sub ficha_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles ficha.PrintPage
+    ' Mono's DrawString takes page units (hundredths of an inch) as points: scaled as on Windows.
+    If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
     Dim x As Single = e.MarginBounds.Left
     Dim y As Single = e.MarginBounds.Top
     Dim interlinea As Single = prnFuente.GetHeight(e.Graphics)

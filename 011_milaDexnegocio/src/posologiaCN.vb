@@ -168,7 +168,7 @@ Public Class posologiaCN
     ''' <summary>
     ''' Builds the weekly sheet from Monday through Sunday. Schedules with the same medicine, the
     ''' same four quantities and the same fueraSPD value share one row, which lists the days they
-    ''' apply.
+    ''' apply. A schedule counts only on the days validaFecha accepts for its periodicity.
     ''' </summary>
     Public Function semana(ePaciente As Integer, eFecha As DateTime) As posolojia
         Dim oSPD As New posolojia
@@ -188,6 +188,7 @@ Public Class posologiaCN
                 ' montamos el dataset
                 '
                 For Each rw As DataRow In rs.Tables(0).Rows
+                    If Not Me.validaFecha(rw("POS_FECHA_INI"), vblFecha, rw("POS_PERIODICIDAD"), rw("POS_NUMERO_DIAS")) Then Continue For
                     ' DataTable.Select expressions need a dot as the decimal separator, so commas
                     ' are replaced here as well.
                     Dim Filtro As String = "idmedicamento = " & rw("MED_ID") & " and MANYANA = " & rw("pos_cant_many").ToString.Replace(",", ".") & " and mediodia = " & _

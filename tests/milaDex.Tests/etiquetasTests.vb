@@ -16,19 +16,21 @@ Public Class etiquetasTests
                 Call New pacientesCN().actualiza(New pacienteCE With {.nombre = nombre, .apellido1 = "Puig", .apellido2 = "Soler", .codigoPostal = "08001", .Poblacion = "Barcelona", .Provincia = "Barcelona", .activo = True, .doctor = 1})
             Next
             Call New medicamentosCN().actualiza(New medicamentosCE With {.descripcion = "Ibuprofeno 600"})
-            Call New posologiaCN().actualiza(New posologiaCE With {.idPaciente = 1, .medicamento = 1, .periodicidad = "E", .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantManyana = 1, .fueraBlister = "N"})
+            For paciente = 1 To 2
+                Call New posologiaCN().actualiza(New posologiaCE With {.idPaciente = paciente, .medicamento = 1, .periodicidad = "E", .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantManyana = 1, .fueraBlister = "N"})
+            Next
             Principal.miembro(Of ToolStripMenuItem)(f, "EtiquetasTorvetixToolStripMenuItem").PerformClick()
             Dim c = f.Controls.Find("TableLayoutPanel1", True)(0).Controls.OfType(Of milaDex.impresionEtiquetas).Single()
             Principal.miembro(Of DateTimePicker)(c, "oDteFecha").Value = #3/6/2024#
             Principal.miembro(Of Button)(c, "oBtnBuscar").PerformClick()
             Dim lista = Principal.miembro(Of DataGridView)(c, "oGrdLista"), etiquetas = Principal.miembro(Of PrintDocument)(c, "etiquetas")
-            Assert.Equal({"Puig Soler, Ana"}, lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NOMBRE_COMPLETO").Value))
+            Assert.Equal({"Puig Soler, Ana", "Puig Soler, Berta"}, lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NOMBRE_COMPLETO").Value))
             ' The print dialog (a form on Mono) is accepted with its own OK button; each label's sheet is closed.
-            Dim fichas As New List(Of Integer)
+            Dim fichas As New List(Of String)
             AddHandler reloj.Tick, Sub()
                                        For Each v In Application.OpenForms.Cast(Of Form).ToList()
                                            If v.GetType().Name = "DialogForm" Then CType(v.AcceptButton, Button).PerformClick()
-                                           If TypeOf v Is milaDex.impresionFichaEtiquetas Then fichas.Add(CType(v, milaDex.impresionFichaEtiquetas).idEtiqueta) : v.Close()
+                                           If TypeOf v Is milaDex.impresionFichaEtiquetas Then fichas.Add(CType(v, milaDex.impresionFichaEtiquetas).idEtiqueta & " " & Principal.miembro(Of Label)(v, "oLblPaciente").Text) : v.Close()
                                        Next
                                    End Sub
             reloj.Start()
@@ -37,9 +39,10 @@ Public Class etiquetasTests
             Assert.Single(CType(etiquetas.PrintController, PreviewPrintController).GetPreviewPageInfo())
             Assert.Equal({"Ha finalizado la impresión de etiquetas, coloque papel blanco para la ficha de las etiquetas. Aparecera una pantalla de impresión por etiqueta."}, d.textos)
             Assert.Empty(lista.Rows)
-            Dim spd = New etiquetasCN().loadPorId(New etiquetasCN().actualizaSpd(1, #3/4/2024#)).Tables(0).Rows(0)
-            Assert.Equal({CInt(spd("SPD_ID"))}, fichas)
-            Assert.Equal(Date.Today, spd("SPD_FECHA"))
+            ' One SPD per patient, recorded by the print; each sheet names its own patient.
+            Dim spd = {1, 2}.Select(Function(p) New etiquetasCN().loadPorId(New etiquetasCN().actualizaSpd(p, #3/4/2024#)).Tables(0).Rows(0)).ToList()
+            Assert.Equal({spd(0)("SPD_ID") & " Paciente : Puig Soler, Ana", spd(1)("SPD_ID") & " Paciente : Puig Soler, Berta"}, fichas)
+            Assert.Equal(Date.Today, spd(1)("SPD_FECHA"))
         End Using
     End Sub
 End Class
