@@ -17,6 +17,9 @@ fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/8089) 2>/dev/null; then
   /usr/bin/python3 stubs/licencias/servidor.py 8089 > run/licencias.log 2>&1 &
 fi
+# milaDex's start-up licence check (frmPrincipal.cambiarEstadoApp) needs it listening: wait for it.
+for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8089) 2>/dev/null && break; sleep 0.2; done
+(exec 3<>/dev/tcp/127.0.0.1/8089) 2>/dev/null || { echo "licence stand-in not listening (run/licencias.log)" >&2; exit 1; }
 # SMTP stand-in (stubs/smtp/servidor.py) on 127.0.0.1:2525: error reports and requests land in run/correo.
 if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
   /usr/bin/python3 stubs/smtp/servidor.py run/correo 2525 > run/correo.log 2>&1 &

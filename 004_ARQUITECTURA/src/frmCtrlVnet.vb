@@ -25,8 +25,6 @@ Public Class frmCtrlVnet
             AddHandler CType(eControl, ComboBox).SelectedIndexChanged, AddressOf cambiaControl
         ElseIf TypeOf eControl Is DateTimePicker Then
             AddHandler CType(eControl, DateTimePicker).ValueChanged, AddressOf cambiaControl
-        ElseIf TypeOf eControl Is NumericUpDown Then
-            AddHandler CType(eControl, NumericUpDown).ValueChanged, AddressOf cambiaControl
         Else
             AddHandler eControl.TextChanged, AddressOf cambiaControl
         End If

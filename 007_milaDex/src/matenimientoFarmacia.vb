@@ -80,6 +80,8 @@ Public Class matenimientoFarmacia
             mNegocio.actualiza(eFarmacia)
             ' Reached only if actualiza returns without throwing.
             MsgBox("Se han grabado correctamente los datos de farmacia")
+            ' The saved values are no unsaved changes.
+            frmCtrl.ActivaControlCambios()
         End If
     End Sub
 #End Region

@@ -35,8 +35,8 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Turns the Jet SQL into SQLite SQL: #yyyy/MM/dd# dates become 'yyyy-MM-dd', DELETE * FROM
-        ''' becomes DELETE FROM and the * and ? wildcards of a LIKE pattern become % and _. Text
-        ''' inside quotes is left alone otherwise. For a text source the CSV file is loaded first.
+        ''' becomes DELETE FROM. Text inside quotes is left alone (LIKE takes % and _, as Jet through
+        ''' OLE DB does). For a text source the CSV file is loaded first.
         ''' </summary>
         Friend Function traduce(sql As String) As String
             If texto Then
@@ -47,9 +47,7 @@ Namespace Global.System.Data.OleDb
             End If
             Dim partes() As String = Regex.Split(sql, "('(?:[^']|'')*')")
             For i As Integer = 0 To partes.Length - 1
-                If partes(i).StartsWith("'") Then
-                    If i > 0 AndAlso Regex.IsMatch(partes(i - 1), "\blike\s*$", RegexOptions.IgnoreCase) Then partes(i) = partes(i).Replace("*", "%").Replace("?", "_")
-                Else
+                If Not partes(i).StartsWith("'") Then
                     partes(i) = Regex.Replace(partes(i), "#(\d{4})/(\d{2})/(\d{2})#", "'$1-$2-$3'")
                     partes(i) = Regex.Replace(partes(i), "\bdelete\s+\*\s+from\b", "DELETE FROM", RegexOptions.IgnoreCase)
                 End If

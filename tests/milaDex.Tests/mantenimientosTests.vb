@@ -79,8 +79,9 @@ Public Class mantenimientosTests
             Principal.miembro(Of Button)(c, "cGrabar").PerformClick()
             Principal.miembro(Of TextBox)(c, "cTelefono").Text = "931234567"
             Principal.miembro(Of Button)(c, "cGrabar").PerformClick()
-            Assert.Equal({"Debe especificarse el telefono", "Se han grabado correctamente los datos de farmacia"}, d.textos)
+            ' The saved values are no unsaved changes: leaving the screen asks nothing.
             abre(f, "cBotonDoctores")
+            Assert.Equal({"Debe especificarse el telefono", "Se han grabado correctamente los datos de farmacia"}, d.textos)
             c = abre(f, "FarmaciaToolStripMenuItem")
             Assert.Equal({"Farmacia Puig", "931234567", "C/ Major, 1"}, {"cNombre", "cTelefono", "cDireccion"}.Select(Function(n) Principal.miembro(Of TextBox)(c, n).Text))
             Dim farmacia = New tablasAuxiliaresCN().loadFarmacia()
