@@ -11,11 +11,13 @@ using System.Threading;
 namespace general.Tests
 {
     /// <summary>
-    /// Mail received by the SMTP stand-in (stubs/smtp/servidor.py on 127.0.0.1:2525, as app.config says).
+    /// Mail received by the tests' SMTP stand-in (stubs/smtp/servidor.py on 127.0.0.1, on the port of its
+    /// own that app.config gives, so that another stand-in, such as start.sh's on 2525, does not take it).
     /// </summary>
     public static class Correo
     {
         public static readonly string Carpeta = Path.Combine(Path.GetTempPath(), "miladex-correo");
+        static readonly int Puerto;
 
         static Correo()
         {
@@ -25,11 +27,12 @@ namespace general.Tests
                 .GetType("Dalravik.Comunicaciones.My.MySettings").GetProperty("Default").GetValue(null);
             foreach (SettingElement s in ((ClientSettingsSection)ConfigurationManager.GetSection("applicationSettings/Dalravik.Comunicaciones.My.MySettings")).Settings)
                 ajustes[s.Name] = Convert.ChangeType(s.Value.ValueXml.InnerText, ajustes.Properties[s.Name].PropertyType);
+            Puerto = (int)ajustes["puertoSmtp"];
         }
 
         static bool Escucha()
         {
-            try { new TcpClient("127.0.0.1", 2525).Close(); return true; }
+            try { new TcpClient("127.0.0.1", Puerto).Close(); return true; }
             catch (SocketException) { return false; }
         }
 
@@ -40,7 +43,7 @@ namespace general.Tests
             var dir = AppDomain.CurrentDomain.BaseDirectory;
             while (!File.Exists(Path.Combine(dir, "stubs/smtp/servidor.py"))) dir = Path.GetDirectoryName(dir);
             Directory.CreateDirectory(Carpeta);
-            Process.Start(new ProcessStartInfo("/bin/sh", $"-c 'exec /usr/bin/python3 \"{dir}/stubs/smtp/servidor.py\" \"{Carpeta}\" 2525 60 </dev/null >>\"{Carpeta}/servidor.log\" 2>&1'") { UseShellExecute = false });
+            Process.Start(new ProcessStartInfo("/bin/sh", $"-c 'exec /usr/bin/python3 \"{dir}/stubs/smtp/servidor.py\" \"{Carpeta}\" {Puerto} 60 </dev/null >>\"{Carpeta}/servidor.log\" 2>&1'") { UseShellExecute = false });
             for (int i = 0; i < 50 && !Escucha(); i++) Thread.Sleep(200);
         }
 

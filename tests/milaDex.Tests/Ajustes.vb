@@ -3,12 +3,13 @@
 ''' assembly: the values this project's app.config gives a part are copied into its My.Settings.
 ''' </summary>
 Public Module Ajustes
-    Public Sub aplicar(ByVal tipoDeLaParte As Type)
+    Public Function aplicar(ByVal tipoDeLaParte As Type) As Configuration.ApplicationSettingsBase
         Dim tipo = tipoDeLaParte.Assembly.GetTypes().First(Function(t) t.FullName.EndsWith(".My.MySettings"))
         Dim valores = CType(tipo.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
         Dim config = XDocument.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
         For Each s In config.Root.<applicationSettings>.Elements(tipo.FullName).<setting>
             valores(s.@name) = Convert.ChangeType(s.<value>.Value, valores.Properties(s.@name).PropertyType)
         Next
-    End Sub
+        Return valores
+    End Function
 End Module

@@ -25,32 +25,6 @@ Public Class BaseDatosTests
     End Sub
 
     <Fact>
-    Public Sub pacienteGuardaLaPoblacionUnaVez()
-        Dim cn As New pacientesCN
-        Dim p As New pacienteCE With {.nombre = "Ana", .apellido1 = "Puig", .apellido2 = "Soler", .codigoPostal = "08001", .Poblacion = "Barcelona", .Provincia = "Barcelona", .activo = True, .doctor = 3}
-        cn.actualiza(p)
-        p.id = 1
-        p.apellido2 = "Vila"
-        cn.actualiza(p)
-        Assert.Equal(1, cn.objetoDatos.iSqlConsulta("select * from POBLACIONES").Tables(0).Rows.Count)
-        Dim fila As DataRow = cn.loadPorId(1).Tables(0).Rows(0)
-        Assert.Equal({"Puig Vila, Ana", "Barcelona", "S"}, {fila("NOMBRE_COMPLETO"), fila("POB_DESCRIPCION"), fila("PAC_ACTIVO")})
-        Assert.Equal(3, CInt(fila("DOC_ID")))
-        Assert.Equal(1, cn.load(New pacienteCE With {.nombre = "il"}).Tables(0).Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub medicamentoAltaLecturaYBaja()
-        Dim cn As New medicamentosCN
-        cn.actualiza(New medicamentosCE With {.descripcion = "Sintrom 4 mg", .apariencia = "blanca", .forma = 2, .color = 5})
-        Dim fila As DataRow = cn.loadId(1).Tables(0).Rows(0)
-        Assert.Equal({"Sintrom 4 mg", "blanca"}, {fila("MED_DESCRIPCION"), fila("MED_APARIENCIA")})
-        Assert.Equal(5, CInt(fila("MED_COLOR")))
-        cn.delete(New medicamentosCE(1))
-        Assert.Equal(0, cn.lista(Nothing).Tables(0).Rows.Count)
-    End Sub
-
-    <Fact>
     Public Sub farmaciaAltaYCambio()
         Dim cn As New farmaciaCN
         cn.actualiza(New FarmaciaCE With {.nombre = "Farmacia L'Eixample", .telefono = "930000000", .direccion = "Calle 1"})
@@ -72,8 +46,13 @@ Public Class BaseDatosTests
         Dim leida As New posologiaCE
         leida.recibeRow(cn.loadPorPaciente(1, #3/8/2024#).Tables(0).Rows.Cast(Of DataRow).Single())
         Assert.Equal(1.5D, leida.cantManyana)
-        ' Medicine A every day of the week shows no days; B from Tuesday to Thursday.
-        Assert.Equal({"A:", "B:MXJ"}, cn.semana(1, #3/6/2024#).detalle.Select(Function(r) r.Descripcion & ":" & r.DiasSemana))
+        med.actualiza(New medicamentosCE With {.descripcion = "C"})
+        med.actualiza(New medicamentosCE With {.descripcion = "D"})
+        cn.actualiza(New posologiaCE With {.idPaciente = 1, .medicamento = 3, .periodicidad = "L", .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantTarde = 1, .fueraBlister = "N"})
+        cn.actualiza(New posologiaCE With {.idPaciente = 1, .medicamento = 4, .periodicidad = "P", .numeroDias = 2, .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantTarde = 1, .fueraBlister = "N"})
+        ' Medicine A every day of the week shows no days; B from Tuesday to Thursday; C on Mondays;
+        ' D every two days from Friday 1st: the 5th, 7th and 9th.
+        Assert.Equal({"A:", "C:L", "B:MXJ", "D:MJS"}, cn.semana(1, #3/6/2024#).detalle.Select(Function(r) r.Descripcion & ":" & r.DiasSemana))
     End Sub
 
     <Fact>

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports CAD.Base.conexiones
 Imports MySql.Data.MySqlClient
 
@@ -26,10 +25,9 @@ Public Class ClassDatosMySqlTests
     Public Sub sentenciaErroneaLlegaAlLlamadorYCierraConexionLibera()
         Dim d = cad()
         Assert.Throws(Of MySqlException)(Sub() d.iSqlConsulta("SELECT * FROM no_existe"))
-        Dim cn = GetType(ClassDatosMySql).GetField("mCn", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.NotNull(cn.GetValue(d))
+        ' A closed connection is let go: the next statement opens a new one.
         d.iCierraConexion()
-        Assert.Null(cn.GetValue(d))
+        Assert.Equal(1, CInt(d.iSqlConsulta("SELECT 1 AS n").Tables(0).Rows(0)("n")))
     End Sub
 
     <Fact>

@@ -1,37 +1,18 @@
-Imports System.Configuration
 Imports System.IO
-Imports System.Net.Sockets
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Mail received by the SMTP stand-in (stubs/smtp/servidor.py on 127.0.0.1:2525, as app.config says).
+''' Mail received by the tests' SMTP stand-in (stubs/smtp/servidor.py on 127.0.0.1, on the port of its
+''' own that app.config gives, so that another stand-in, such as start.sh's on 2525, does not take it).
 ''' </summary>
 Public Module Correo
     Public ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "miladex-correo")
 
-    Private Function Escucha() As Boolean
-        Try
-            Call New TcpClient("127.0.0.1", 2525).Close()
-            Return True
-        Catch ex As SocketException
-            Return False
-        End Try
-    End Function
-
     ''' <summary>Points My.Settings at the stand-in and starts it unless one listens; it ends itself after 60 s without connections.</summary>
     Public Sub Arrancar()
-        Ajustes.aplicar(GetType(Dalravik.Comunicaciones.SendMailGmail))
-        If Escucha() Then Return
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(dir, "stubs/smtp/servidor.py"))
-            dir = Path.GetDirectoryName(dir)
-        Loop
+        Dim puerto As Integer = Ajustes.aplicar(GetType(Dalravik.Comunicaciones.SendMailGmail))("puertoSmtp")
         Directory.CreateDirectory(Carpeta)
-        Process.Start(New ProcessStartInfo("/bin/sh", $"-c 'exec /usr/bin/python3 ""{dir}/stubs/smtp/servidor.py"" ""{Carpeta}"" 2525 60 </dev/null >>""{Carpeta}/servidor.log"" 2>&1'") With {.UseShellExecute = False})
-        For i = 1 To 50
-            If Escucha() Then Exit For
-            Threading.Thread.Sleep(200)
-        Next
+        Servidores.arrancar("smtp/servidor.py", puerto, Carpeta, puerto, "60")
     End Sub
 
     ''' <summary>The received message holding marca, its base64 parts decoded; Nothing if none.</summary>

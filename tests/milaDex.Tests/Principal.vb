@@ -7,15 +7,15 @@ Imports System.Reflection
 ''' </summary>
 Public Module Principal
     Public Function abrir() As milaDex.frmPrincipal
-        Ajustes.aplicar(GetType(milaDex.frmPrincipal))
+        Dim ajustesPrograma = Ajustes.aplicar(GetType(milaDex.frmPrincipal))
         Ajustes.aplicar(GetType(Dalravik.Comunicaciones.SendMailGmail))
         Dim raiz As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(raiz, "data"))
         File.Move(BaseDatos.nueva(), Path.Combine(raiz, "data", "miladex.mdb"))
         File.Delete("c:\MILADEX\miladex.mdb")
-        Dim puerto As Integer
-        Using ftp As Process = programaTests.servidorFtp(raiz, puerto), d As New Dialogos()
-            miembro(Of Configuration.ApplicationSettingsBase)(GetType(milaDex.frmPrincipal).Assembly.GetType("milaDex.My.MySettings"), "Default")("servidorFTP") = "127.0.0.1:" & puerto
+        Dim puerto As Integer = Servidores.puertoLibre()
+        Using ftp As Process = Servidores.arrancar("ftp/servidor.py", puerto, raiz, puerto), d As New Dialogos()
+            ajustesPrograma("servidorFTP") = "127.0.0.1:" & puerto
             Dim f As New milaDex.frmPrincipal
             f.Show()
             Application.DoEvents()

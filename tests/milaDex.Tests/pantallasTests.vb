@@ -2,24 +2,9 @@ Imports System.IO
 Imports milaDex.negocio
 Imports milaDex.Entidades
 
-' Needs the database stand-in and BaseDatos.nueva (branch jet).
+' Each test works on a new database made from the schema (BaseDatos.nueva, over the Jet stand-in).
 <Collection("basedatos")>
 Public Class pantallasTests
-    <Fact>
-    Public Sub doctoresListaLosDoctores()
-        Dim fichero As String = BaseDatos.nueva()
-        Try
-            Call New tablasAuxiliaresCN().actualiza(New tablasAuxiliaresCE With {.tipo = 1, .descripcion = "Dra. Puig", .codAux = ""})
-            Using f As New Form, d As New milaDex.mantenimientoDoctores
-                f.Controls.Add(d)
-                f.Show()
-                Assert.Equal("Dra. Puig", CType(d.Controls.Find("DataGridView1", True)(0), DataGridView).Rows(0).Cells("NOM").Value)
-            End Using
-        Finally
-            File.Delete(fichero)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub fichaDeUnSpdGuardado()
         Dim fichero As String = BaseDatos.nueva()

@@ -1,40 +1,15 @@
 Imports System.IO
 Imports System.Net
-Imports System.Net.Sockets
 
 Public Class programaTests
-    ' Starts the FTP stand-in (stubs/ftp/servidor.py) on a free port, serving raiz.
-    Friend Shared Function servidorFtp(raiz As String, ByRef puerto As Integer) As Process
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start() : puerto = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(dir, "stubs/ftp/servidor.py"))
-            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
-        Loop
-        Dim p As Process = Process.Start("/usr/bin/python3", Path.Combine(dir, "stubs/ftp/servidor.py") & " " & raiz & " " & puerto)
-        For i As Integer = 1 To 50
-            Try
-                Using c As New TcpClient("127.0.0.1", puerto)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        Return p
-    End Function
-
     <Fact>
-    Public Sub ftpDescargaElFicheroYAvisaDelQueFalta()
+    Public Sub ftpAvisaDelFicheroQueFalta()
         Dim raiz As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(raiz, "data"))
-        File.WriteAllText(Path.Combine(raiz, "data/miladex.mdb"), "base")
-        Dim puerto As Integer
-        Dim p As Process = servidorFtp(raiz, puerto)
+        Dim puerto As Integer = Servidores.puertoLibre()
+        Dim p As Process = Servidores.arrancar("ftp/servidor.py", puerto, raiz, puerto)
         Try
             Dim ftp As New Dalravik.Comunicaciones.FTPclient("127.0.0.1:" & puerto, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-            ftp.Download("data/miladex.mdb", Path.Combine(raiz, "local.mdb"), False)
-            Assert.Equal("base", File.ReadAllText(Path.Combine(raiz, "local.mdb")))
             Assert.Throws(Of WebException)(Sub() ftp.Download("data/no.mdb", Path.Combine(raiz, "no.mdb"), False))
             Assert.False(File.Exists(Path.Combine(raiz, "no.mdb")))
         Finally

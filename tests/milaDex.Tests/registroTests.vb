@@ -1,5 +1,3 @@
-Imports System.Net.Sockets
-
 ''' <summary>
 ''' Points UTILITIES' licence client at the stand-in as app.config says, and starts the stand-in
 ''' (stubs/licencias/servidor.py) on 127.0.0.1:8089 unless it is already running.
@@ -10,26 +8,12 @@ Public Class servidorLicencias
     Public Sub New()
         Ajustes.aplicar(GetType(UTILITIES.HardDisk))
         SyncLock GetType(servidorLicencias)
-            If proceso IsNot Nothing OrElse escucha() Then Return
+            If proceso IsNot Nothing Then Return
+            proceso = Servidores.arrancar("licencias/servidor.py", 8089, "8089")
             ' One stand-in for every test class, ended with the test domain.
-            proceso = Process.Start("/usr/bin/python3", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "servidor.py") & """ 8089")
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proceso.Kill()
-            For i = 1 To 50
-                If escucha() Then Return
-                Threading.Thread.Sleep(100)
-            Next
+            If proceso IsNot Nothing Then AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proceso.Kill()
         End SyncLock
     End Sub
-
-    Private Shared Function escucha() As Boolean
-        Try
-            Using c As New TcpClient("127.0.0.1", 8089)
-                Return True
-            End Using
-        Catch ex As SocketException
-            Return False
-        End Try
-    End Function
 End Class
 
 Public Class registroTests
