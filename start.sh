@@ -30,4 +30,5 @@ sleep 1
 cd run
 # The program keeps its database in the folder "c:\MILADEX\" under run/ (downloaded on first start).
 export LANG=es_ES.UTF-8
+export FONTCONFIG_FILE="$PWD/../stubs/fuentes/fonts.conf"
 exec mono ../$EXE
