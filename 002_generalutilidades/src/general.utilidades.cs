@@ -22,10 +22,10 @@ namespace general.utilidades
         /// </summary>
         private struct NETRESOURCE
         {
-            public long dwScope;
-            public long dwType;
-            public long dwDisplayType;
-            public long dwUsage;
+            public int dwScope;
+            public int dwType;
+            public int dwDisplayType;
+            public int dwUsage;
             public string lpLocalName;
             public string lpRemoteName;
             public string lpComment;
@@ -72,7 +72,7 @@ namespace general.utilidades
         /// cmdCancel pass them with ref.
         /// </summary>
         [DllImport("mpr.dll", EntryPoint = "WNetAddConnection2A", CharSet = CharSet.Ansi, SetLastError = true, ExactSpelling = true)]
-        private static extern long WNetAddConnection2(NETRESOURCE lpNetResource, [MarshalAs(UnmanagedType.VBByRefStr)] ref string lpPassword, [MarshalAs(UnmanagedType.VBByRefStr)] ref string lpUserName, long dwFlags);
+        private static extern int WNetAddConnection2(ref NETRESOURCE lpNetResource, [MarshalAs(UnmanagedType.VBByRefStr)] ref string lpPassword, [MarshalAs(UnmanagedType.VBByRefStr)] ref string lpUserName, int dwFlags);
 
         public string localName;  //ejemplo "M:"
         public string remoteName;  //ejemplo "\\servidor\recurso$"
@@ -99,7 +99,7 @@ namespace general.utilidades
             oNetResource.lpRemoteName = remoteName;
             // CONNECT_UPDATE_PROFILE makes the mapping remembered in the user profile, so it is
             // restored at the next logon.
-            lReturn = WNetAddConnection2(oNetResource, ref MyPass, ref MyUser, CONNECT_UPDATE_PROFILE);
+            lReturn = WNetAddConnection2(ref oNetResource, ref MyPass, ref MyUser, CONNECT_UPDATE_PROFILE);
 
             if (lReturn == NO_ERROR)// el valor de retorno es: 0.
             {
@@ -116,7 +116,7 @@ namespace general.utilidades
         }
 
         [DllImport("mpr.dll", EntryPoint = "WNetCancelConnection2A", CharSet = CharSet.Ansi, SetLastError = true, ExactSpelling = true)]
-        private static extern long WNetCancelConnection2([MarshalAs(UnmanagedType.VBByRefStr)] ref string lpName, long dwFlags, long fForce);
+        private static extern int WNetCancelConnection2([MarshalAs(UnmanagedType.VBByRefStr)] ref string lpName, int dwFlags, int fForce);
 
         private void cmdCancel()
         {

@@ -45,7 +45,7 @@ Public Class gridEditable
             Select Case tipoDato.ToUpper()
                 Case "N", "I"
                     oColumna.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    If tipoDato = "I" Then
+                    If tipoDato.ToUpper() = "I" Then
                         oColumna.DefaultCellStyle.Format = "C2"
                     Else
                         oColumna.DefaultCellStyle.Format = "N"
@@ -102,7 +102,7 @@ Public Class gridEditable
             oColumna.HeaderText = titulo
             oColumna.Width = longitud
             oColumna.ReadOnly = Not editable
-            oColumna.Visible = Me.Visible
+            oColumna.Visible = True
             oColumna.DataPropertyName = campoOrigen
 
             If editable = False Then
@@ -135,9 +135,9 @@ Public Class gridEditable
     Public Sub cargaDatos(ByVal oDt As DataTable)
         Try
             For Each dReg As DataRow In oDt.Rows
-                Me.Rows.Add()
+                Dim fila As Integer = Me.Rows.Add()
                 For columna As Integer = 0 To oDt.Columns.Count - 1
-                    Me.Rows(Me.NewRowIndex - 1).Cells(columna).Value = dReg.Item(columna)
+                    Me.Rows(fila).Cells(columna).Value = dReg.Item(columna)
                 Next
             Next
         Catch ex As Exception
@@ -149,8 +149,17 @@ Public Class gridEditable
 
 
 #Region " FUNCIONES SOBREESCRITAS FW "
+    ''' <summary>
+    ''' F3, Enter, Delete and F12 are this grid's own keys; every other key keeps the grid's own
+    ''' handling and the KeyDown event.
+    ''' </summary>
     Protected Overrides Sub OnKeyDown(ByVal e As System.Windows.Forms.KeyEventArgs)
-        ProcessDialogKey(e.KeyCode)
+        Select Case e.KeyData
+            Case Keys.F3, Keys.Enter, Keys.Delete, Keys.F12
+                ProcessDialogKey(e.KeyData)
+            Case Else
+                MyBase.OnKeyDown(e)
+        End Select
     End Sub
 
     ''' <summary>
@@ -158,7 +167,7 @@ Public Class gridEditable
     ''' Se comprueba si en campos obligatorios se ha introducido valor.
     ''' </summary>
     Protected Overrides Sub OnRowValidating(ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs)
-
+        MyBase.OnRowValidating(e)
         Try
 
             If Me.CurrentRow.IsNewRow Then
@@ -196,9 +205,9 @@ Public Class gridEditable
         Dim validacionOK As Boolean = True
         Dim oC As DataGridViewCell
 
-        oC = Me.SelectedCells(0)
+        oC = Me.Rows(e.RowIndex).Cells(e.ColumnIndex)
         If EditingControl Is Nothing Then
-            RaiseEvent pulsadoEnter(oC.OwningColumn.Name, oC.OwningRow, validacionOK, CurrentCell.Value)
+            RaiseEvent pulsadoEnter(oC.OwningColumn.Name, oC.OwningRow, validacionOK, oC.Value)
         Else
             RaiseEvent pulsadoEnter(oC.OwningColumn.Name, oC.OwningRow, validacionOK, EditingControl.Text)
         End If
@@ -232,6 +241,7 @@ Public Class gridEditable
                             celdaActual.Value = fBusqueda.valorRetornado
                             RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, True, fBusqueda.valorRetornado)
                         End If
+                        fBusqueda.Dispose()
                     End If
                     Exit Select
                 Case Keys.Enter
@@ -241,7 +251,7 @@ Public Class gridEditable
                     Else
                         RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, enter, EditingControl.Text)
                     End If
-                    Return enter
+                    Return Not enter OrElse MyBase.ProcessDialogKey(e)
                 Case Keys.Delete
                     Dim borrar As Boolean = True
                     RaiseEvent borrandoLinea(CurrentRow, borrar)

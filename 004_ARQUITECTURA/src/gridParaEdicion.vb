@@ -36,7 +36,7 @@ Public Class gridParaEdicion
             Select Case tipoDato.ToUpper
                 Case "N", "I"
                     columnaNueva.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    If tipoDato = "I" Then
+                    If tipoDato.ToUpper = "I" Then
                         columnaNueva.DefaultCellStyle.Format = "C2"
                     Else
                         columnaNueva.DefaultCellStyle.Format = "N2"
@@ -90,6 +90,7 @@ Public Class gridParaEdicion
                     If vFormBusqueda.valorEncontrado Then
                         vCelda.Value = vFormBusqueda.valorRetornado
                     End If
+                    vFormBusqueda.Dispose()
                 End If
             End If
             ' The Insert key raises pulsadoEnter with the current column name and row.
@@ -113,7 +114,7 @@ Public Class gridParaEdicion
                 ' A column added outside columnaTextBox has no entry, so the lookup throws and the
                 ' row is not cancelled.
                 If vColumnasValidacion(datos.Rows(e.RowIndex).Cells(vIndice).OwningColumn.Name).campoObligatorio Then
-                    If datos.Rows(e.RowIndex).Cells(vIndice).Value = "" Then
+                    If Convert.ToString(datos.Rows(e.RowIndex).Cells(vIndice).Value) = "" Then
                         e.Cancel = True
                         MsgBox(vColumnasValidacion(datos.Rows(e.RowIndex).Cells(vIndice).OwningColumn.Name).mensajeObligatorio)
                     End If

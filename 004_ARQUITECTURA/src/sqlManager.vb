@@ -22,11 +22,11 @@ Public Class sqlManager
 
 #Region " FUNCIONES PRIVADAS "
     Private Function cpoFechaSql(ByVal efecha As Date) As String
-        Return "'" & efecha.ToShortDateString & "'"
+        Return "'" & Format(efecha, "yyyyMMdd") & "'"
     End Function
 
     Private Function cpoFecha(ByVal efecha As Date) As String
-        Return "#" & efecha.ToShortDateString & "#"
+        Return "#" & Format(efecha, "yyyy/MM/dd") & "#"
     End Function
 
     Private Function cpoNumeroEntero(ByVal eImporte As Integer) As String
@@ -88,7 +88,7 @@ Public Class sqlManager
         Else
             accion = tipoAccion.update
             For Each campo As sqlCampos In listaCampos
-                If oDs.Tables(0).Rows(0).Item(campo.nombreCampo) <> campo.valor Then
+                If getCampo(oDs.Tables(0).Rows(0).Item(campo.nombreCampo), campo.tipoDato) <> getCampo(campo.valor, campo.tipoDato) Then
                     reg = True
                 End If
             Next

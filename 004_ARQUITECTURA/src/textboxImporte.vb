@@ -80,7 +80,7 @@ Public Class textboxImporte
         End If
         If e.KeyCode = Keys.Subtract Then
             e.SuppressKeyPress = True
-            txtEntero.Text = "-" & txtEntero.Text
+            If Not txtEntero.Text.Contains("-") Then txtEntero.Text = "-" & txtEntero.Text
         End If
     End Sub
 

@@ -49,12 +49,13 @@ Public Class CONTAC
     ' The "/" becomes the current culture's date separator.
     pes = Format(DateTime.Now, "MM/yyyy")
 
-    ' mesComprobado is set only in the constructor, so later calls on this instance keep
-    ' returning True.
+    ' The month recorded below is kept in mesComprobado too, so a later call on this instance
+    ' returns False.
     If mesComprobado = pes Then
       mesDescuadrado = False
     Else
 
+      mesComprobado = pes
       blnTrovat = False
 
       For Each mNewRow In ds.Tables(0).Rows

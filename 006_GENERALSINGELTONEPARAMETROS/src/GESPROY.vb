@@ -38,7 +38,7 @@ Public Class GESPROY
 
 
   ''' <summary>
-  ''' Built on first read; separate from MILADEX.instancia, which keeps its own GESPROY.
+  ''' Built on first read.
   ''' </summary>
   Public Shared Property instancia() As GESPROY
     Get

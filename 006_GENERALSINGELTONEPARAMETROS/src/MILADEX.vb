@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class MILADEX
 
-  Private Shared mObj As GESPROY
+  Private Shared mObj As MILADEX
 
   'BASES DE DATOS GESPROY
   Private mDataBase As String
@@ -18,18 +18,17 @@ Public Class MILADEX
   End Property
 
   ''' <summary>
-  ''' Returns a GESPROY kept in this class's own shared field, separate from the one
-  ''' GESPROY.instancia returns.
+  ''' Returns the one MILADEX, whose baseDatos holds the program's database.
   ''' </summary>
-  Public Shared Property instancia() As GESPROY
+  Public Shared Property instancia() As MILADEX
     Get
       ' Built on first read; assigning Nothing makes the next read build a new one.
       If mObj Is Nothing Then
-        mObj = New GESPROY
+        mObj = New MILADEX
       End If
       Return mObj
     End Get
-    Set(ByVal value As GESPROY)
+    Set(ByVal value As MILADEX)
       mObj = value
     End Set
   End Property

@@ -130,7 +130,7 @@ Public Class frmPrincipal
                 ftp.Download("data/miladex.mdb", carpeta & fichero, False)
                 ftp = Nothing
             End If
-            GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.servidor = carpeta & fichero
+            GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.baseDatos = carpeta & fichero
 
             cambiarEstadoApp()
 

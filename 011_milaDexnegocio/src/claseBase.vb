@@ -7,8 +7,8 @@ Public MustInherit Class claseBase : Inherits ARQUITECTURA.claseBase
     ''' </summary>
     Public Const FORMATO_FECHA As String = "yyyy/MM/dd"
     Public Sub New()
-        ' Every subclass connects to the server held by the shared parameters instance.
-        MyBase.New(GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.servidor, "Talmetix")
+        ' Every subclass connects to the database held by the shared parameters instance.
+        MyBase.New(GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.baseDatos, "Talmetix")
     End Sub
 
     Public Overrides Sub actualiza(oEntidad As ARQUITECTURA.entidadBase)

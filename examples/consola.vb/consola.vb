@@ -46,12 +46,12 @@ Module consola
                        End Function)
         paso("AGVISITAS, CONTAC_W, GESPROY, MILADEX, ClassSingeltoneCAD", Function()
                                                                             Dim antes As Boolean = MILADEX.existeInstancia
-                                                                            MILADEX.instancia.servidor = "c:\MILADEX\miladex.mdb"
+                                                                            MILADEX.instancia.baseDatos = "c:\MILADEX\miladex.mdb"
                                                                             GESPROY.instancia.USUARIO = "ana"
                                                                             AGVISITAS.instancia.contenedorDatos = New DataSet("visitas")
                                                                             CONTAC_W.instancia.esRelease = True
                                                                             CAD.Base.ClassSingeltoneCAD.instancia.servidor = "127.0.0.1"
-                                                                            Return antes & " -> " & MILADEX.instancia.servidor & ", " & GESPROY.instancia.USUARIO & ", " & AGVISITAS.instancia.contenedorDatos.DataSetName & " (" & AGVISITAS.instancia.tipoCADenUso.ToString() & "), release " & CONTAC_W.instancia.esRelease & ", " & CAD.Base.ClassSingeltoneCAD.instancia.servidor
+                                                                            Return antes & " -> " & MILADEX.instancia.baseDatos & ", " & GESPROY.instancia.USUARIO & ", " & AGVISITAS.instancia.contenedorDatos.DataSetName & " (" & AGVISITAS.instancia.tipoCADenUso.ToString() & "), release " & CONTAC_W.instancia.esRelease & ", " & CAD.Base.ClassSingeltoneCAD.instancia.servidor
                                                                         End Function)
         paso("RSAResult", Function()
                               Dim r As New RSAResult(Text.Encoding.Unicode.GetBytes("milaDex"))

@@ -23,9 +23,9 @@ int GetVolumeInformationA(const char *raiz, char *nombre, int32_t tamNombre, int
     return 1;
 }
 
-/* NETRESOURCE as general.utilidades declares it: four C# long (64-bit) fields, four ANSI strings. */
+/* NETRESOURCE as Windows lays it out: four DWORDs, four ANSI strings. */
 typedef struct {
-    int64_t dwScope, dwType, dwDisplayType, dwUsage;
+    uint32_t dwScope, dwType, dwDisplayType, dwUsage;
     char *lpLocalName, *lpRemoteName, *lpComment, *lpProvider;
 } NETRESOURCE;
 
@@ -33,17 +33,17 @@ typedef struct {
 typedef struct mapeo { char *local, *remoto; struct mapeo *sig; } mapeo;
 static mapeo *mapeos;
 
-int64_t WNetAddConnection2A(NETRESOURCE nr, char *clave, char *usuario, int64_t flags)
+uint32_t WNetAddConnection2A(const NETRESOURCE *nr, const char *clave, const char *usuario, uint32_t flags)
 {
     mapeo *m;
-    if (nr.lpLocalName == NULL || nr.lpLocalName[0] == '\0')
+    if (nr->lpLocalName == NULL || nr->lpLocalName[0] == '\0')
         return 0; /* a connection with no local name redirects nothing */
     for (m = mapeos; m != NULL; m = m->sig)
-        if (strcasecmp(m->local, nr.lpLocalName) == 0)
+        if (strcasecmp(m->local, nr->lpLocalName) == 0)
             return 85; /* ERROR_ALREADY_ASSIGNED */
     m = malloc(sizeof *m);
-    m->local = strdup(nr.lpLocalName);
-    m->remoto = strdup(nr.lpRemoteName ? nr.lpRemoteName : "");
+    m->local = strdup(nr->lpLocalName);
+    m->remoto = strdup(nr->lpRemoteName ? nr->lpRemoteName : "");
     m->sig = mapeos;
     mapeos = m;
     return 0;

@@ -13,7 +13,7 @@ Public Module BaseDatos
             p.StandardInput.Close()
             p.WaitForExit()
         End Using
-        GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.servidor = fichero
+        GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.baseDatos = fichero
         Return fichero
     End Function
 End Module

@@ -50,13 +50,16 @@ Public Class arquitecturaTests
     Public Sub gridParaEdicionNoDejaSalirDeUnaFilaSinElCampoObligatorio()
         Dim g As New gridParaEdicion
         g.columnaTextBox("NOMBRE", "Nombre", 100, obligatorio:=True, mensajeObligatorio:="Falta el nombre")
-        g.columnaTextBox("CANTIDAD", "Cantidad", 100, "N")
+        g.columnaTextBox("CANTIDAD", "Cantidad", 100, "N", obligatorio:=True, mensajeObligatorio:="Falta la cantidad")
         Using f As Form = enForm(g), d As New Dialogos()
             g.gridDatos.Rows.Add("", 1D)
             Assert.True(salidaCancelada(g.gridDatos, 0))
             Assert.Equal({"Falta el nombre"}, d.textos)
             g.gridDatos.Rows(0).Cells(0).Value = "Ana"
             Assert.False(salidaCancelada(g.gridDatos, 0))
+            g.gridDatos.Rows(0).Cells(1).Value = DBNull.Value
+            Assert.True(salidaCancelada(g.gridDatos, 0))
+            Assert.Equal("Falta la cantidad", d.textos.Last())
         End Using
     End Sub
 
@@ -64,9 +67,17 @@ Public Class arquitecturaTests
     Public Sub gridEditableValidaCopiaConF12YBorraSiBorrandoLineaLoAcepta()
         Dim g As New gridEditable
         g.columnaTextBox("NOMBRE", "Nombre", 100, obligatorio:=True, mensajeObligatorio:="Falta el nombre")
-        Dim borrar As Boolean
+        Dim borrar, aceptar As Boolean
+        Dim teclas As Integer
         AddHandler g.borrandoLinea, Sub(r As DataGridViewRow, ByRef ok As Boolean) ok = borrar
-        Using f As Form = enForm(g), d As New Dialogos()
+        AddHandler g.KeyDown, Sub(s As Object, k As KeyEventArgs) teclas += 1
+        Using f As New Form, d As New Dialogos()
+            Dim ds As New DataSet
+            ds.Tables.Add().Columns.Add("ID", GetType(Integer))
+            f.Controls.Add(g)
+            g.columnaComboBox("TIPO", "Tipo", 80, ds, "ID", "ID")
+            Assert.True(g.Columns("TIPO").Visible)
+            f.Show()
             g.Rows.Add("Ana")
             g.Rows.Add("")
             g.CurrentCell = g.Rows(1).Cells(0)
@@ -74,6 +85,16 @@ Public Class arquitecturaTests
             Assert.Equal({"Falta el nombre"}, d.textos)
             llama(g, "ProcessDialogKey", Keys.F12)
             Assert.Equal("Ana", g.Rows(1).Cells(0).Value)
+            g.CurrentCell = g.Rows(0).Cells(0)
+            llama(g, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            Assert.Equal({1, 1}, {g.CurrentCell.RowIndex, teclas})
+            AddHandler g.pulsadoEnter, Sub(c As String, r As DataGridViewRow, ByRef ok As Boolean, v As Object) ok = aceptar
+            llama(g, "ProcessDialogKey", Keys.Enter)
+            Assert.Equal(1, g.CurrentCell.RowIndex)
+            aceptar = True
+            llama(g, "ProcessDialogKey", Keys.Enter)
+            Assert.Equal(2, g.CurrentCell.RowIndex)
+            g.CurrentCell = g.Rows(1).Cells(0)
             llama(g, "ProcessDialogKey", Keys.Delete)
             Assert.Equal(3, g.Rows.Count)
             borrar = True

@@ -8,7 +8,7 @@ Public Class principalTests
     Public Sub primerArranqueDescargaLaBaseYQuedaEnEdicionGratuita()
         Using f As milaDex.frmPrincipal = Principal.abrir()
             Assert.True(File.Exists("c:\MILADEX\miladex.mdb"))
-            Assert.Equal("c:\MILADEX\miladex.mdb", GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.servidor)
+            Assert.Equal("c:\MILADEX\miladex.mdb", GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.baseDatos)
             For Each nombre In {"cBotonAgrupaciones", "cBotonUsuarios", "cBotonConsultas"}
                 Assert.False(f.Controls.Find(nombre, True)(0).Enabled)
             Next

@@ -9,7 +9,7 @@ Public Class sqlManagerTests
         s.add("C", tipoDatos.tdFecha, #3/5/2024#)
         s.add("D", tipoDatos.tdNumericoDecimal, 3.25D)
         s.add("E", tipoDatos.tdFechaSql, #3/5/2024#)
-        Assert.Equal("insert into T (A,B,C,D,E) values ('O Brien',7,#05/03/2024#,3.25,'05/03/2024')", s.toSql())
+        Assert.Equal("insert into T (A,B,C,D,E) values ('O Brien',7,#2024/03/05#,3.25,'20240305')", s.toSql())
     End Sub
 
     <Fact>
@@ -23,6 +23,6 @@ Public Class sqlManagerTests
         s.add("E", tipoDatos.tdFechaSql, "")
         s.add("ID", tipoDatos.tdNumericoEntero, 4, True)
         s.add("K", tipoDatos.tdTexto, "x", True)
-        Assert.Equal("UPDATE T SET A = '',B = 0,C = #01/01/1950#,D = 0,E = '01/01/1950' WHERE ID = 4 and K = 'x'", s.toSql())
+        Assert.Equal("UPDATE T SET A = '',B = 0,C = #1950/01/01#,D = 0,E = '19500101' WHERE ID = 4 and K = 'x'", s.toSql())
     End Sub
 End Class
