@@ -32,6 +32,12 @@ Public Class SendMailGmail
       Client.Send(Msg)
     Catch Excepcion As Exception
       Throw Excepcion
+    Finally
+      ' Sent or not, the message, its attachment files and the client are released (Mono's
+      ' MailMessage.Dispose leaves the attachments open, so they are disposed themselves).
+      Msg.Attachments.Dispose()
+      Msg.Dispose()
+      Client.Dispose()
     End Try
   End Sub
 

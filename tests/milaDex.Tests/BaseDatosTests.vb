@@ -15,6 +15,7 @@ Public Class BaseDatosTests
     <Fact>
     Public Sub tablasAuxiliaresAltaCambioYBaja()
         Dim cn As New tablasAuxiliaresCN
+        Assert.ThrowsAny(Of Exception)(Sub() cn.objetoDatos.iSqlEjecuta("DELETE FROM NO_EXISTE"))
         cn.actualiza(New tablasAuxiliaresCE With {.tipo = 1, .descripcion = "Dr. O'Brien", .codAux = ""})
         Dim fila As DataRow = cn.listaId(1).Tables(0).Rows(0)
         Assert.Equal("Dr. O'Brien", fila("TAB_DESCRIPCION"))

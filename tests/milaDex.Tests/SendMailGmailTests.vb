@@ -15,6 +15,7 @@ Public Class SendMailGmailTests
         m.DestinatarioAdd("dos@correo.example")
         m.AttachAdd(adjunto)
         m.Envio()
+        File.WriteAllText(adjunto, "el adjunto ya no está abierto")
         Dim recibido = Correo.Buscar(marca)
         Assert.Contains("Subject: Prueba " & marca & vbCrLf, recibido)
         Assert.Contains("To: uno@correo.example, dos@correo.example" & vbCrLf, recibido)

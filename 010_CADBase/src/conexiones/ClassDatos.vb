@@ -29,6 +29,12 @@ Public Class ClassDatos
     ''' </summary>
     Private intReturnValue As Integer = Nothing
 
+    ''' <summary>
+    ''' Return parameter of a stored procedure run through ConsultaReader. Its value arrives only once
+    ''' the reader is closed, so valorRetornado reads it then.
+    ''' </summary>
+    Private prmRetornoReader As SqlParameter
+
 #Region "variables de conexion"
     Private bolAutentificacionSQL As Boolean = False
 
@@ -139,6 +145,7 @@ Public Class ClassDatos
 
     Public ReadOnly Property valorRetornado As Integer
         Get
+            If prmRetornoReader IsNot Nothing Then intReturnValue = prmRetornoReader.Value
             valorRetornado = intReturnValue
         End Get
     End Property
@@ -344,6 +351,7 @@ Public Class ClassDatos
             cargaParametros(cmnd, colParametros)
 
             Call Ejecuta(cmnd)
+            devuelveParametros(cmnd, colParametros)
         Catch ex As Exception
             Throw ex
         End Try
@@ -357,6 +365,7 @@ Public Class ClassDatos
             AbreConexion()
 
             intReturnValue = Nothing
+            prmRetornoReader = Nothing
 
             cmnd.CommandType = CommandType.StoredProcedure
             cmnd.CommandText = strProcedimiento
@@ -381,7 +390,12 @@ Public Class ClassDatos
             While Not res.IsCompleted
                 System.Threading.Thread.Sleep(100)
             End While
+
+            ' Ends the call: a failure on the server is thrown here.
+            cmnd.EndExecuteNonQuery(res)
+            devuelveParametros(cmnd, colParametros)
         Catch ex As Exception
+            CancelaTransaccion()
             Throw ex
         End Try
     End Sub
@@ -445,6 +459,7 @@ Public Class ClassDatos
             cargaParametros(cmnd, colParametros)
 
             SpConsultaObject = ConsultaEscalar(cmnd)
+            devuelveParametros(cmnd, colParametros)
         Catch ex As Exception
             Throw ex
         End Try
@@ -474,6 +489,7 @@ Public Class ClassDatos
             cargaParametros(cmnd, colParametros)
 
             Dset = Consulta(cmnd)
+            devuelveParametros(cmnd, colParametros)
         Catch ex As Exception
             Throw ex
         End Try
@@ -495,8 +511,8 @@ Public Class ClassDatos
                 Dim prm As New SqlParameter()
 
                 prm.ParameterName = kyVlPar.Key
-                ' A Nothing value means the parameter is not sent at all; a SQL NULL needs
-                ' DBNull.Value.
+                ' A Nothing value marks an output parameter (see the methods' docs); a SQL NULL
+                ' input needs DBNull.Value.
                 prm.Value = kyVlPar.Value
 
                 'Depenent del parametre passat,el direm si quéés 
@@ -505,9 +521,15 @@ Public Class ClassDatos
                     prm.DbType = DbType.Date
                 End If
 
-                ' Every entry is input only. Keys are used exactly as given, so they must carry
-                ' the "@" prefix (see iCaracterParametro).
-                prm.Direction = ParameterDirection.Input
+                ' Every other entry is input only. Keys are used exactly as given, so they must
+                ' carry the "@" prefix (see iCaracterParametro).
+                If kyVlPar.Value Is Nothing Then
+                    prm.Direction = ParameterDirection.Output
+                    ' An output parameter of unknown type needs a size; -1 sets no limit.
+                    prm.Size = -1
+                Else
+                    prm.Direction = ParameterDirection.Input
+                End If
                 cmnd.Parameters.Add(prm)
             Next
         End If
@@ -524,6 +546,15 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
+    ''' Puts the values of the output parameters back into the dictionary, under their keys.
+    ''' </summary>
+    Private Sub devuelveParametros(ByVal cmnd As SqlCommand, ByVal colParametros As Dictionary(Of String, Object))
+        For Each prm As SqlParameter In cmnd.Parameters
+            If prm.Direction = ParameterDirection.Output Then colParametros(prm.ParameterName) = prm.Value
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Executalasentènciade SQL
     ''' </summary>
     ''' <param name="cmnd"></param>
@@ -533,6 +564,7 @@ Public Class ClassDatos
             Call AbreConexion()
 
             intReturnValue = Nothing
+            prmRetornoReader = Nothing
 
             cmnd.Connection = mCnn
 
@@ -570,6 +602,7 @@ Public Class ClassDatos
             Call AbreConexion()
 
             intReturnValue = Nothing
+            prmRetornoReader = Nothing
 
             Cmnd.Connection = mCnn
 
@@ -609,6 +642,7 @@ Public Class ClassDatos
             Call AbreConexion()
 
             intReturnValue = Nothing
+            prmRetornoReader = Nothing
 
             Cmnd.Connection = mCnn
 
@@ -620,7 +654,7 @@ Public Class ClassDatos
             dReader = Cmnd.ExecuteReader()
 
             If Cmnd.CommandType = CommandType.StoredProcedure Then
-                intReturnValue = Cmnd.Parameters(mReturnValue).Value
+                prmRetornoReader = Cmnd.Parameters(mReturnValue)
             End If
         Catch ex As Exception
             CancelaTransaccion()
@@ -643,6 +677,7 @@ Public Class ClassDatos
             Call AbreConexion()
 
             intReturnValue = Nothing
+            prmRetornoReader = Nothing
 
             Cmnd.Connection = mCnn
 
@@ -784,7 +819,7 @@ Public Class ClassDatos
 
     Public ReadOnly Property iReturnValue As Integer Implements interficies.iBaseAccesoDatos.iReturnValue
         Get
-            iReturnValue = Me.intReturnValue
+            iReturnValue = Me.valorRetornado
         End Get
     End Property
 

@@ -69,10 +69,11 @@ Public Class ClassDatosAcces
 
             InfoAdapter.ExecuteNonQuery()
 
-            MiConexion.Close()
-
         Catch ex As Exception
             Throw ex
+        Finally
+            ' Closed also when the statement fails, so the next call can open it again.
+            If MiConexion IsNot Nothing Then MiConexion.Close()
         End Try
     End Sub
 

@@ -12,6 +12,7 @@ Public Class ClassDatosCSV
 #Region "metodos publicos"
     Public Function cargaDataset(ByVal strFichero As String) As DataSet
         Dim Dset As New DataSet
+        Dim oConn As OleDbConnection = Nothing
 
         Try
             ' Esto lo coje automáticamente...
@@ -33,11 +34,11 @@ Public Class ClassDatosCSV
             strConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFilePath & ";Extended Properties=text;"
 
             '' We use an ADO connection object.
-            Dim oConn As New OleDbConnection(strConn)
+            oConn = New OleDbConnection(strConn)
             oConn.Open()
 
             Dim strSQL As String
-            strSQL = "SELECT * FROM " & sFileName
+            strSQL = "SELECT * FROM [" & sFileName & "]"
 
             Dim cmnd As New OleDbCommand(strSQL, oConn)
             Dim Dadap As New OleDbDataAdapter
@@ -54,6 +55,9 @@ Public Class ClassDatosCSV
 
         Catch ex As Exception
             Throw ex
+        Finally
+            ' Still set only when opening or filling failed: the connection is released then too.
+            If oConn IsNot Nothing Then oConn.Dispose()
         End Try
 
         Return Dset
@@ -81,6 +85,7 @@ Public Class ClassDatosCSV
     ''' </remarks>
     Public Function cargaDataset_DaD(ByVal strFichero As String) As DataSet
         Dim Dset As New DataSet
+        Dim oConn As OleDbConnection = Nothing
 
         Try
             ' Esto lo coje automáticamente...
@@ -99,13 +104,13 @@ Public Class ClassDatosCSV
             strConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFilePath & ";Extended Properties='text;HDR=YES;FMT=CSVDelimited'"
 
             ' We use an ADO connection object.
-            Dim oConn As New OleDbConnection(strConn)
+            oConn = New OleDbConnection(strConn)
             oConn.Open()
 
             Dim strSQL As String
             ' Rows with an empty ISIN or COD_PROD are skipped. A file without both column headers
             ' makes the query fail.
-            strSQL = "SELECT * FROM " & sFileName & " WHERE ISIN IS NOT NULL AND COD_PROD IS NOT NULL"
+            strSQL = "SELECT * FROM [" & sFileName & "] WHERE ISIN IS NOT NULL AND COD_PROD IS NOT NULL"
 
             Dim cmnd As New OleDbCommand(strSQL, oConn)
             Dim Dadap As New OleDbDataAdapter
@@ -120,6 +125,9 @@ Public Class ClassDatosCSV
 
         Catch ex As Exception
             Throw ex
+        Finally
+            ' Still set only when opening or filling failed: the connection is released then too.
+            If oConn IsNot Nothing Then oConn.Dispose()
         End Try
 
         Return Dset

@@ -80,7 +80,7 @@ Public Class ClassDatosMySql
     Private Sub iniciaConexion()
         Try
             ' An existing connection is reused. A new one is built only after cierraConexion has
-            ' cleared mCn.
+            ' cleared mCn, or after an open that failed.
             If mCn Is Nothing Then
                 Dim cadena As String
 
@@ -99,6 +99,8 @@ Public Class ClassDatosMySql
             End If
 
         Catch ex As Exception
+            ' Cleared so that the next call builds and opens a fresh connection.
+            mCn = Nothing
             Throw ex
         End Try
 
