@@ -124,10 +124,13 @@ Public Class impresionEtiquetas
   Private Sub etiquetas_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles etiquetas.PrintPage
     Try
       ' Mono's DrawString takes page units (hundredths of an inch) as points: scaled as on Windows.
-      If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
-      ' Every page, not only the first, starts at the slot chosen in etiquetaInicial, which the
-      ' designer limits to 1 to 4.
-      prnPuntEtiqueta = Convert.ToInt32(etiquetaInicial.Value)
+      ' Mono hands each page the previous page's transform, so the scale is set from the identity.
+      If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ResetTransform() : e.Graphics.ScaleTransform(0.72F, 0.72F)
+      ' The first page starts at the slot chosen in etiquetaInicial (set before printing; the
+      ' designer limits it to 1 to 4). Every later page is a fresh sheet and starts at slot 1.
+      ' Writing starts at the top of that slot.
+      If prnPuntEtiqueta > MAX_ETIQUETA Then prnPuntEtiqueta = 1
+      getEtiquetaPos()
 
       Do While prnPuntEtiqueta <= MAX_ETIQUETA
         Dim eliminables As List(Of System.Data.DataRow) = New List(Of System.Data.DataRow)
@@ -227,19 +230,21 @@ Public Class impresionEtiquetas
           prnDsPosolojia.detalle.RemovedetalleRow(rowEliminable)
         Next
 
-        ' Once all of a patient's rows are printed, the next patient takes the next slot. An empty
-        ' grid forces the loop to end.
+        ' Once all of a patient's rows are printed, the next patient takes the next slot, or the
+        ' slot the last line already moved to, which is still empty. An empty grid forces the loop
+        ' to end.
         If prnDsPosolojia.detalle.Rows.Count = 0 Then
           prnPaciente = 0
           If oGrdLista.Rows.Count = 0 Then
             prnPuntEtiqueta = MAX_ETIQUETA + 1
-          Else
+          ElseIf prnPosicionInicial > PRIMERA + (LONGITUDETIQUETA * (prnPuntEtiqueta - 1)) Then
             prnPuntEtiqueta += 1
           End If
         End If
       Loop
-      ' The grid works as the queue of pending patients, so more pages follow while rows remain.
-      If oGrdLista.Rows.Count > 0 Then
+      ' The grid works as the queue of pending patients, so more pages follow while rows remain
+      ' or while the current patient still has rows to print.
+      If oGrdLista.Rows.Count > 0 Or prnPaciente <> 0 Then
         e.HasMorePages = True
       End If
     Catch ex As Exception
@@ -278,10 +283,11 @@ Public Class impresionEtiquetas
       If Me.oGrdLista.Rows.Count = 0 Then
         Exit Sub
       End If
-      ' State is reset before printing so the first page starts with a new patient and an empty
-      ' list of ids.
+      ' State is reset before printing so the first page starts with a new patient, at the chosen
+      ' slot, and an empty list of ids.
       prmListaEtiquetas.Clear()
       prnPaciente = 0
+      prnPuntEtiqueta = Convert.ToInt32(etiquetaInicial.Value)
       ' The pharmacy data is loaded once per print job and is shown on every label.
       prnFarmacia = prnNTablasAux.loadFarmacia()
       Dim dlgImpresion As PrintDialog = New PrintDialog()

@@ -55,6 +55,8 @@ Public Class mantenimientoDoctores
                 e.Cancel = True
             End If
         Catch ex As Exception
+            ' A refused or failed deletion keeps the row in the grid, as the database keeps it.
+            e.Cancel = True
             general.errores.envioLog.envioEx(ex, "", True)
             MsgBox(ex.Message)
         End Try

@@ -77,7 +77,10 @@ Public Class mantenimientoPacientes
         ' validaFecha accepts that day from its start date, periodicity and number of days.
         Dim lPosoligias As DataSet = mPosolojia.loadPorPaciente(mIdPaciente, cSeleccionFecha.SelectionStart)
         ' The list is cleared first, so changing the date replaces the schedules instead of
-        ' appending to them.
+        ' appending to them. The old schedule controls are disposed.
+        For lIndice As Integer = listaControles.Controls.Count - 1 To 0 Step -1
+            listaControles.Controls(lIndice).Dispose()
+        Next
         listaControles.Controls.Clear()
         For Each lFila As DataRow In lPosoligias.Tables(0).Rows
             If mPosolojia.validaFecha(lFila("POS_FECHA_INI"), cSeleccionFecha.SelectionStart, lFila("POS_PERIODICIDAD"), lFila("POS_NUMERO_DIAS")) Then

@@ -252,6 +252,7 @@ Public Class posologiaDiaria
                 Me.idMedicamento = ds.Tables(0).Rows(0).Item("med_id")
                 mPosolojiaGrabada = False
             End If
+            eBus.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message())
             envioLog.envioEx(ex, "POSOLOGIADIARIA.VB", True)

@@ -43,6 +43,29 @@ Public Class etiquetasTests
             Dim spd = {1, 2}.Select(Function(p) New etiquetasCN().loadPorId(New etiquetasCN().actualizaSpd(p, #3/4/2024#)).Tables(0).Rows(0)).ToList()
             Assert.Equal({spd(0)("SPD_ID") & " Paciente : Puig Soler, Ana", spd(1)("SPD_ID") & " Paciente : Puig Soler, Berta"}, fichas)
             Assert.Equal(Date.Today, spd(1)("SPD_FECHA"))
+            ' Berta alone from the last slot with 20 pack rows: 16 fit there, the other 4 go on a second page, inside its labels.
+            For cantidad = 2 To 20
+                Call New posologiaCN().actualiza(New posologiaCE With {.idPaciente = 2, .medicamento = 1, .periodicidad = "E", .fechaIni = #3/1/2024#, .fechaFin = #3/31/2024#, .cantManyana = cantidad, .fueraBlister = "N"})
+            Next
+            Principal.miembro(Of CheckBox)(c, "oChkPaciente").Checked = True
+            Principal.miembro(Of ComboBox)(c, "oCboPaciente").SelectedValue = 2L
+            Principal.miembro(Of NumericUpDown)(c, "etiquetaInicial").Value = 4
+            Principal.miembro(Of Button)(c, "oBtnBuscar").PerformClick()
+            etiquetas.PrintController = New PreviewPrintController()
+            Principal.miembro(Of Button)(c, "Button1").PerformClick()
+            Dim paginas = CType(etiquetas.PrintController, PreviewPrintController).GetPreviewPageInfo()
+            Assert.Equal(2, paginas.Length)
+            ' The first page fills the last label to its end; the second prints nothing lower.
+            Dim ultimaLinea = Function(p As PreviewPageInfo) As Integer
+                                  Dim imagen = CType(p.Image, Bitmap)
+                                  For y = imagen.Height - 1 To 0 Step -1
+                                      For x = 0 To imagen.Width - 1
+                                          If imagen.GetPixel(x, y).A > 128 AndAlso imagen.GetPixel(x, y).GetBrightness() < 0.5 Then Return y
+                                      Next
+                                  Next
+                                  Return -1
+                              End Function
+            Assert.InRange(ultimaLinea(paginas(1)), 0, ultimaLinea(paginas(0)))
         End Using
     End Sub
 End Class
