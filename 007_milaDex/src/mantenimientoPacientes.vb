@@ -319,6 +319,7 @@ Public Class mantenimientoPacientes
                 Me.idPaciente = lBuscador.valorRetornado
                 Me.frmCtrl.ActivaControlCambios()
             End If
+            lBuscador.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
             general.errores.envioLog.envioEx(ex, "MANTENIMIENTOPACIENTES.VB", True)

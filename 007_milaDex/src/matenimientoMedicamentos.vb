@@ -137,6 +137,7 @@ Public Class matenimientoMedicamentos
                 ' The loaded values are no unsaved changes.
                 Me.frmCtrl.ActivaControlCambios()
             End If
+            eBuscar.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
             general.errores.envioLog.envioEx(ex, "MANTENIMIENTOMEDICAMENTOS.VB", True)
