@@ -24,8 +24,8 @@ Public Class etiquetasCN : Inherits claseBase
                 ' SPD_FECHA records the day of creation, while SPD_FECHA_SPD holds the requested
                 ' dosing date.
                 objetoDatos.iSqlEjecuta("INSERT INTO SPD_GENERADOS (SPD_FECHA, PAC_ID, SPD_FECHA_SPD) VALUES (#" & Format(Date.Now.Date, FORMATO_FECHA) & "#," & idPaciente.ToString & ",#" & Format(fechaSpd, FORMATO_FECHA) & "#)")
-                ' The highest id of this patient and date is the row just inserted, whatever other rows
-                ' another client adds meanwhile.
+                ' The highest id of this patient and date: rows that another client adds meanwhile for
+                ' other patients or dates are not taken.
                 ultimoRegistro = objetoDatos.iSqlConsulta("select max(spd_id) as maximo from SPD_GENERADOS where pac_id = " & idPaciente & " and spd_fecha_spd = #" & Format(fechaSpd, FORMATO_FECHA) & "#")
                 If ultimoRegistro.Tables(0).Rows.Count = 0 Then
                     Throw New Exception("Error al generar el spd")
