@@ -1,8 +1,6 @@
-using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Drawing;
 using System.IO;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 namespace general.errores;
 
@@ -11,7 +9,6 @@ public class envioLog
     /// <summary>
     /// eProcedimiento is not used; only eTexto becomes the mail body.
     /// </summary>
-    [MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
     public static void envioError(string eProcedimiento, string eTexto)
     {
         try
@@ -22,17 +19,13 @@ public class envioLog
             sendMailGmail.Subject = "[ERROR] " + My.MyProject.Application.Info.ProductName;
             sendMailGmail.Envio();
         }
-        catch (Exception ex)
+        catch (Exception)
         {
             // Any failure while building or sending the report is swallowed so that reporting an
             // error never raises a new one.
-            ProjectData.SetProjectError(ex);
-            Exception ex2 = ex;
-            ProjectData.ClearProjectError();
         }
     }
 
-    [MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
     public static void envioEx(Exception inEx, string eProcedimiento = "", bool capturaPantalla = true)
     {
         try
@@ -42,39 +35,36 @@ public class envioLog
             {
                 return;
             }
-            string text = "Error : " + DateTime.Now.ToString() + "\r\n";
-            text = text + "Apli.   [" + My.MyProject.Application.Info.ProductName + "]\r\n";
+            string texto = "Error : " + DateTime.Now.ToString() + "\r\n";
+            texto = texto + "Apli.   [" + My.MyProject.Application.Info.ProductName + "]\r\n";
             // The procedure line appears only when a non-empty name is passed.
-            if (Operators.CompareString(eProcedimiento, "", TextCompare: false) != 0)
+            if (!string.IsNullOrEmpty(eProcedimiento))
             {
-                text = text + "Proced. [" + eProcedimiento + "]\r\n";
+                texto = texto + "Proced. [" + eProcedimiento + "]\r\n";
             }
-            text = text + "Texto   [" + textoError(inEx) + "]\r\n";
-            text = text + "sistema [" + My.MyProject.Computer.Info.OSFullName + "," + My.MyProject.Computer.Info.OSPlatform + "," + My.MyProject.Computer.Info.OSVersion + "]\r\n";
-            text = text + "memoria [" + My.MyProject.Computer.Info.AvailablePhysicalMemory.ToString() + "," + My.MyProject.Computer.Info.AvailableVirtualMemory.ToString() + "]\r\n";
-            text = text + "usuario [" + My.MyProject.Computer.Name + "," + My.MyProject.User.Name + "," + My.MyProject.User.CurrentPrincipal.Identity.Name + "]\r\n";
-            text = text + "version [" + My.MyProject.Application.Info.Version.ToString() + "]\r\n";
-            text = text + "Stack   [" + inEx.StackTrace + "]\r\n";
-            text += "v 0.2";
+            texto = texto + "Texto   [" + textoError(inEx) + "]\r\n";
+            texto = texto + "sistema [" + My.MyProject.Computer.Info.OSFullName + "," + My.MyProject.Computer.Info.OSPlatform + "," + My.MyProject.Computer.Info.OSVersion + "]\r\n";
+            texto = texto + "memoria [" + My.MyProject.Computer.Info.AvailablePhysicalMemory.ToString() + "," + My.MyProject.Computer.Info.AvailableVirtualMemory.ToString() + "]\r\n";
+            texto = texto + "usuario [" + My.MyProject.Computer.Name + "," + My.MyProject.User.Name + "," + My.MyProject.User.CurrentPrincipal.Identity.Name + "]\r\n";
+            texto = texto + "version [" + My.MyProject.Application.Info.Version.ToString() + "]\r\n";
+            texto = texto + "Stack   [" + inEx.StackTrace + "]\r\n";
+            texto += "v 0.2";
             // The capture is always written to the same temp file, so each report overwrites the
             // previous one.
-            string text2 = Path.GetTempPath() + "logCapture.bmp";
+            string ficheroCaptura = Path.GetTempPath() + "logCapture.bmp";
             Dalravik.Comunicaciones.SendMailGmail sendMailGmail = new Dalravik.Comunicaciones.SendMailGmail();
-            sendMailGmail.Body = text;
+            sendMailGmail.Body = texto;
             sendMailGmail.DestinatarioAdd("soporte@correo.example");
             sendMailGmail.Subject = "[ERROR] " + My.MyProject.Application.Info.ProductName;
             if (capturaPantalla)
             {
-                GetScreenCapture().Save(text2);
-                sendMailGmail.AttachAdd(text2);
+                GetScreenCapture().Save(ficheroCaptura);
+                sendMailGmail.AttachAdd(ficheroCaptura);
             }
             sendMailGmail.Envio();
         }
-        catch (Exception ex)
+        catch (Exception)
         {
-            ProjectData.SetProjectError(ex);
-            Exception ex2 = ex;
-            ProjectData.ClearProjectError();
         }
     }
 
@@ -93,11 +83,11 @@ public class envioLog
     {
         // Each message is wrapped in braces and followed by " -- ", recursing through inner
         // exceptions; for an outer "A" with inner "B" the result is "{A} -- {B} -- ".
-        string text = "{" + ex.Message + "} -- ";
+        string texto = "{" + ex.Message + "} -- ";
         if (ex.InnerException != null)
         {
-            text += textoError(ex.InnerException);
+            texto += textoError(ex.InnerException);
         }
-        return text;
+        return texto;
     }
 }
