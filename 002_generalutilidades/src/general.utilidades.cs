@@ -109,7 +109,7 @@ namespace general.utilidades
             {
                 // The message carries only the numeric result, which can be matched against the
                 // ERROR_ constants above, for example 85 means the drive letter is already in use.
-                throw new System.Exception("Error: " + Microsoft.VisualBasic.CompilerServices.Conversions.ToString(lReturn));
+                throw new System.Exception("Error: " + lReturn.ToString());
             }
 
             return sLocalName;
@@ -128,7 +128,7 @@ namespace general.utilidades
             lReturn = WNetCancelConnection2(ref sNamePath, CONNECT_UPDATE_PROFILE, 0);
 
             if (lReturn != NO_ERROR)
-                throw new System.Exception("Error: " + Microsoft.VisualBasic.CompilerServices.Conversions.ToString(lReturn));
+                throw new System.Exception("Error: " + lReturn.ToString());
         }
 
     }
@@ -171,18 +171,18 @@ namespace general.utilidades
             //devuelve true si la cadena tiene al menos 3 letras (mayúsculas o minúsculas) y 2 dígitos
 
             Regex upper = new Regex("[A-Z]"), lower = new Regex("[a-z]"),
-            number = new Regex("[0-9]"), special = new Regex("[^a-zA-Z0-9]");
-            int cantPsw=0;
+            number = new Regex("[0-9]");
+            int cantLetras=0;
 
 
             // Only ASCII letters are counted, in either case. For example, "aBc12" passes (3
             // letters, 2 digits), while "ab12" fails because it has only 2 letters.
-            cantPsw = upper.Matches(pwd).Count;
-            cantPsw = cantPsw + lower.Matches(pwd).Count;
+            cantLetras = upper.Matches(pwd).Count;
+            cantLetras = cantLetras + lower.Matches(pwd).Count;
             int cantNums=number.Matches(pwd).Count;
 
             // Length and special characters are not checked here.
-            if (cantPsw >= 3 & cantNums >= 2) // cumple
+            if (cantLetras >= 3 & cantNums >= 2) // cumple
                 return true;
             else
                 return false;
