@@ -14,7 +14,7 @@ Public Class CONTAC
   Public Sub New()
 
     Dim mTablaParam As DataTable
-    Dim mNewRow As DataRow
+    Dim mFila As DataRow
 
     If File.Exists(nombreFichero) Then
       ' El formato ya existe, se carga el fichero de formato
@@ -30,9 +30,9 @@ Public Class CONTAC
     End If
 
     ' The row with ID 1 holds the last month checked.
-    For Each mNewRow In ds.Tables(0).Rows
-      If mNewRow.Item("ID") = 1 Then
-        mesComprobado = mNewRow.Item("VAL_TXT")
+    For Each mFila In ds.Tables(0).Rows
+      If mFila.Item("ID") = 1 Then
+        mesComprobado = mFila.Item("VAL_TXT")
       End If
     Next
 
@@ -40,36 +40,36 @@ Public Class CONTAC
 
   Function mesDescuadrado() As Boolean
 
-    Dim mNewRow As DataRow
-    Dim blnTrovat As Boolean
-    Dim pes As String
+    Dim mFila As DataRow
+    Dim blnEncontrado As Boolean
+    Dim mesActual As String
 
     mesDescuadrado = True
 
     ' The "/" becomes the current culture's date separator.
-    pes = Format(DateTime.Now, "MM/yyyy")
+    mesActual = Format(DateTime.Now, "MM/yyyy")
 
     ' The month recorded below is kept in mesComprobado too, so a later call on this instance
     ' returns False.
-    If mesComprobado = pes Then
+    If mesComprobado = mesActual Then
       mesDescuadrado = False
     Else
 
-      mesComprobado = pes
-      blnTrovat = False
+      mesComprobado = mesActual
+      blnEncontrado = False
 
-      For Each mNewRow In ds.Tables(0).Rows
-        If mNewRow.Item("ID") = 1 Then
-          mNewRow.Item("VAL_TXT") = pes
-          blnTrovat = True
+      For Each mFila In ds.Tables(0).Rows
+        If mFila.Item("ID") = 1 Then
+          mFila.Item("VAL_TXT") = mesActual
+          blnEncontrado = True
         End If
       Next
 
-      If Not blnTrovat Then
-        mNewRow = ds.Tables(0).NewRow
-        mNewRow.Item("ID") = 1
-        mNewRow.Item("VAL_TXT") = pes
-        ds.Tables(0).Rows.Add(mNewRow)
+      If Not blnEncontrado Then
+        mFila = ds.Tables(0).NewRow
+        mFila.Item("ID") = 1
+        mFila.Item("VAL_TXT") = mesActual
+        ds.Tables(0).Rows.Add(mFila)
       End If
 
     End If

@@ -9,7 +9,7 @@ Public Class CONTAC_W
 
 #End Region
 
-#Region "Métodos y portiedades Públicas"
+#Region "Métodos y propiedades Públicas"
 
   Public Property esRelease As Boolean
     Get

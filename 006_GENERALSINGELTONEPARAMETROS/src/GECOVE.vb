@@ -16,7 +16,7 @@ Public Class GECOVE
 
 
     Dim ruta As String
-    Dim tt As String()
+    Dim lineas As String()
 
     Dim blnPrueba As Boolean
 
@@ -35,9 +35,9 @@ Public Class GECOVE
       If blnPrueba Then
         ' Line one is the server, line two the centre; fewer lines or non-numeric centre text
         ' throws.
-        tt = IO.File.ReadAllLines(ruta)
-        mServidor = tt(0)
-        mCentro = CInt(tt(1))
+        lineas = IO.File.ReadAllLines(ruta)
+        mServidor = lineas(0)
+        mCentro = CInt(lineas(1))
       End If
     End If
 
@@ -122,15 +122,15 @@ Public Class GECOVE
   Public Sub actualizaInfo()
 
     Dim ruta As String
-    Dim tt(1) As String
+    Dim lineas(1) As String
 
     Try
 
-      tt(0) = mServidor
-      tt(1) = mCentro.ToString
+      lineas(0) = mServidor
+      lineas(1) = mCentro.ToString
 
       ruta = rutaInfo & ficheroInfo
-      IO.File.WriteAllLines(ruta, tt)
+      IO.File.WriteAllLines(ruta, lineas)
     Catch ex As Exception
       Throw (ex)
     End Try

@@ -1,11 +1,11 @@
 ''' <summary>
-'''  Singeltone para los Parametoari
+'''  Singleton de los parámetros de milaDex
 ''' </summary>
 Public Class MILADEX
 
   Private Shared mObj As MILADEX
 
-  'BASES DE DATOS GESPROY
+  'BASE DE DATOS MILADEX
   Private mDataBase As String
 
   Public Property baseDatos As String
