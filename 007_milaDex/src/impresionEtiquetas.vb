@@ -140,7 +140,7 @@ Public Class impresionEtiquetas
           prnPaciente = obtienePacienteLista()
           ' Printed below as a 10-digit number, e.g. 42 becomes "0000000042". The id is kept for a
           ' preparation sheet only when the checkbox is ticked.
-          Dim idEtiqueta As Integer = prnNEtiqueta.actualizaSpd(prnPaciente, prnNPosolojia.fechaSPd(oDteFecha.Value))
+          Dim idEtiqueta As Integer = prnNEtiqueta.actualizaSpd(prnPaciente, prnNPosolojia.fechaSpd(oDteFecha.Value))
           If imprsionFichaEtiquetas.Checked Then prmListaEtiquetas.Add(idEtiqueta)
           prnDsPaciente = prnNPaciente.loadPorId(prnPaciente)
           prnDsPosolojia = prnNPosolojia.semana(prnPaciente, oDteFecha.Value)

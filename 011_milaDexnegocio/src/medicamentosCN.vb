@@ -9,7 +9,7 @@ Public Class medicamentosCN : Inherits claseBase
         Dim medicamento As medicamentosCE = oEntidad
 
         ' Text fields have single quotes doubled so they stay within the SQL string literals.
-        objetoDatos.iSqlEjecuta("insert into medicamentos (med_descripcion, med_composicion, med_apariencia, med_forma, med_color, med_cod_aux) values ('" & Replace(medicamento.descripcion, "'", "''") & "', '" & Replace(medicamento.composicion, "'", "''") & "','" & Replace(medicamento.apariencia, "'", "''") & "'," & CType(medicamento.forma, Integer) & "," & CType(medicamento.color, Integer) & ",'" & Replace(medicamento.codigoAuxiliar, "'", "''") & "')")
+        objetoDatos.iSqlEjecuta("insert into medicamentos (med_descripcion, med_composicion, med_apariencia, med_forma, med_color, med_cod_aux) values ('" & Replace(medicamento.descripcion, "'", "''") & "', '" & Replace(medicamento.composicion, "'", "''") & "','" & Replace(medicamento.apariencia, "'", "''") & "'," & medicamento.forma & "," & medicamento.color & ",'" & Replace(medicamento.codigoAuxiliar, "'", "''") & "')")
 
     End Sub
 
@@ -33,7 +33,6 @@ Public Class medicamentosCN : Inherits claseBase
     End Function
 
     Public Overrides Function busqueda(ByVal oTexto As String) As System.Data.DataSet
-        Dim ds As DataSet
-        Return ds
+        Return Nothing
     End Function
 End Class

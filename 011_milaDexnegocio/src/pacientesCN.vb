@@ -29,7 +29,7 @@ Public Class pacientesCN
         Try
             ' An id of 0 means the patient is new and is inserted. Any other id updates that row.
             Dim oPaciente As pacienteCE = oEntidad
-            Dim poblacionCN1 As New poblacionesCN
+            Dim oPoblaciones As New poblacionesCN
             Dim consulta As String
 
             ' The town is resolved through loadyUpdate while the statement is being built. A new
@@ -40,14 +40,14 @@ Public Class pacientesCN
                 consulta = "insert into paciente (pac_nombre, pac_apellido1, pac_apellido2, pac_direccion, pob_id, " & _
                             "pac_telefono, pac_email, pac_dni, pac_num_ins, pac_activo, doc_id, agr_id, pac_notas) values (" & _
                             "'" & Replace(oPaciente.nombre, "'", "''") & "','" & Replace(oPaciente.apellido1, "'", "''") & "','" & Replace(oPaciente.apellido2, "'", "''") & "','" & Replace(oPaciente.direccion, "'", "''") & "'," & _
-                            poblacionCN1.loadyUpdate(oPaciente.codigoPostal, oPaciente.Poblacion, oPaciente.Provincia) & ",'" & _
+                            oPoblaciones.loadyUpdate(oPaciente.codigoPostal, oPaciente.Poblacion, oPaciente.Provincia) & ",'" & _
                             Replace(oPaciente.telefono, "'", "''") & "','" & Replace(oPaciente.email, "'", "''") & "','" & Replace(oPaciente.dni, "'", "''") & "','" & Replace(oPaciente.numIns, "'", "''") & "','" & IIf(oPaciente.activo, "S", "N") & _
                             "'," & oPaciente.doctor & "," & oPaciente.agrupacion & ",'" & Replace(oPaciente.notas, "'", "''") & "')"
             Else
                 ' actualizamos
                 '
                 consulta = "UPDATE PACIENTE SET PAC_NOMBRE = '" & Replace(oPaciente.nombre, "'", "''") & "', PAC_APELLIDO1 = '" & Replace(oPaciente.apellido1, "'", "''") & "',  " & _
-                            "PAC_APELLIDO2 = '" & Replace(oPaciente.apellido2, "'", "''") & "', PAC_DIRECCION = '" & Replace(oPaciente.direccion, "'", "''") & "', POB_ID = " & poblacionCN1.loadyUpdate(oPaciente.codigoPostal, oPaciente.Poblacion, oPaciente.Provincia) & ", " & _
+                            "PAC_APELLIDO2 = '" & Replace(oPaciente.apellido2, "'", "''") & "', PAC_DIRECCION = '" & Replace(oPaciente.direccion, "'", "''") & "', POB_ID = " & oPoblaciones.loadyUpdate(oPaciente.codigoPostal, oPaciente.Poblacion, oPaciente.Provincia) & ", " & _
                             "PAC_TELEFONO = '" & Replace(oPaciente.telefono, "'", "''") & "', PAC_EMAIL = '" & Replace(oPaciente.email, "'", "''") & "', PAC_DNI = '" & Replace(oPaciente.dni, "'", "''") & "', PAC_NUM_INS = '" & Replace(oPaciente.numIns, "'", "''") & "', " & _
                             "PAC_ACTIVO = '" & IIf(oPaciente.activo, "S", "N") & "', DOC_ID = " & oPaciente.doctor & ", AGR_ID = " & oPaciente.agrupacion & ", PAC_NOTAS = '" & Replace(oPaciente.notas, "'", "''") & "' WHERE PAC_ID = " & oPaciente.id
             End If

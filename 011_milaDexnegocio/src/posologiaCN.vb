@@ -98,8 +98,7 @@ Public Class posologiaCN
             ' Returns the patient's schedules whose date range includes eFecha, both ends
             ' included.
             Dim SQL As String = "SELECT * FROM POSOLOJIA WHERE PAC_ID = " & iPaciente & " AND #" & Format(eFecha, FORMATO_FECHA) & "# BETWEEN POS_FECHA_INI AND POS_FECHA_FIN"
-            Dim resultado As DataSet = Me.objetoDatos.iSqlConsulta(SQL)
-            Return resultado
+            Return Me.objetoDatos.iSqlConsulta(SQL)
 
         Catch ex As Exception
             Throw ex
@@ -146,7 +145,7 @@ Public Class posologiaCN
     ''' Steps back to the Monday of eFecha's week. A Monday is returned unchanged, and a Sunday goes
     ''' back six days.
     ''' </summary>
-    Public Function fechaSPd(eFecha As DateTime) As DateTime
+    Public Function fechaSpd(eFecha As DateTime) As DateTime
 
         Dim fdev As DateTime = eFecha
         While fdev.DayOfWeek <> DayOfWeek.Monday
@@ -181,7 +180,7 @@ Public Class posologiaCN
             oMedicamentos = New medicamentosCN
             ' Colocamos al paciente en un principio de la semana
             '
-            vblFecha = Me.fechaSPd(vblFecha)
+            vblFecha = Me.fechaSpd(vblFecha)
             While Not Fin
                 Dim rs As DataSet = Me.loadPorPaciente(ePaciente, vblFecha)
                 Dim oNewRow As posolojia.detalleRow
@@ -212,12 +211,12 @@ Public Class posologiaCN
 
                     Else
                         oNewRow = oSPD.detalle.NewdetalleRow
-                        Dim oMedicamentos1 As DataSet = oMedicamentos.loadId(rw("MED_ID"))
+                        Dim rsMedicamento As DataSet = oMedicamentos.loadId(rw("MED_ID"))
 
                         oNewRow.idMedicamento = rw("MED_ID")
                         ' The medicine is expected to exist. If it does not, Rows(0) throws.
-                        oNewRow.Descripcion = oMedicamentos1.Tables(0).Rows(0)("med_descripcion")
-                        oNewRow.Apariencia = oMedicamentos1.Tables(0).Rows(0)("MED_APARIENCIA")
+                        oNewRow.Descripcion = rsMedicamento.Tables(0).Rows(0)("med_descripcion")
+                        oNewRow.Apariencia = rsMedicamento.Tables(0).Rows(0)("MED_APARIENCIA")
                         oNewRow.Manyana = rw("pos_cant_many")
                         oNewRow.MedioDia = rw("pos_cant_medio")
                         oNewRow.Tarde = rw("pos_cant_tarde")
@@ -243,24 +242,24 @@ Public Class posologiaCN
     ''' This is the reverse of the letters used by decideDia and validaFecha.
     ''' </summary>
     Public Function diaSemanaLetra(eFecha As DateTime) As String
-        Dim fdev As String = ""
+        Dim letra As String = ""
         Select Case eFecha.DayOfWeek
             Case DayOfWeek.Monday
-                fdev = "L"
+                letra = "L"
             Case DayOfWeek.Tuesday
-                fdev = "M"
+                letra = "M"
             Case DayOfWeek.Wednesday
-                fdev = "X"
+                letra = "X"
             Case DayOfWeek.Thursday
-                fdev = "J"
+                letra = "J"
             Case DayOfWeek.Friday
-                fdev = "V"
+                letra = "V"
             Case DayOfWeek.Saturday
-                fdev = "S"
+                letra = "S"
             Case DayOfWeek.Sunday
-                fdev = "D"
+                letra = "D"
         End Select
-        Return fdev
+        Return letra
     End Function
 
 End Class

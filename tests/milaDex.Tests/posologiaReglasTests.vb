@@ -15,7 +15,7 @@ Public Class posologiaReglasTests
         Assert.Equal(#3/4/2024#, cn.decideDia(#2/28/2024#, "L"))
         Assert.Equal(inicio, cn.decideDia(inicio, "V"))
         Assert.Equal(inicio, cn.decideDia(inicio, "Z"))
-        Assert.Equal(#2/26/2024#, cn.fechaSPd(#3/3/2024#))
+        Assert.Equal(#2/26/2024#, cn.fechaSpd(#3/3/2024#))
         Assert.Equal("X", cn.diaSemanaLetra(#2/28/2024#))
     End Sub
 End Class
