@@ -188,7 +188,7 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' FinalizemLa transacció
+    ''' Finalitzem la transacció
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub FinalizaTransaccion()
@@ -208,7 +208,7 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Cancelem La transacció
+    ''' Cancel·lem la transacció
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub CancelaTransaccion()
@@ -229,10 +229,10 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Faremsql al servidoren el pas de la F de SQL
+    ''' Farem SQL al servidor obtenint un DataSet
     ''' </summary>
-    ''' <param name="strCadenaSql">Esunacadenadecaràcters que indicaelca de qué queremos fer.</param>
-    ''' <returns>Retorna un conjuntde dades obtingutesen la consulta.</returns>
+    ''' <param name="strCadenaSql">És una cadena de caràcters que indica què volem fer.</param>
+    ''' <returns>Retorna un conjunt de dades obtingudes en la consulta.</returns>
     ''' <remarks></remarks>
     Public Function sqlConsulta(ByVal strCadenaSql As String) As DataSet
         Dim cmnd As New SqlCommand()
@@ -256,9 +256,9 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Faremsql al servidor obtenint un sqlDataReader
+    ''' Farem SQL al servidor obtenint un SqlDataReader
     ''' </summary>
-    ''' <param name="strCadenaSql">Cadena de conexió al servidor amb instrucció Sql</param>
+    ''' <param name="strCadenaSql">Cadena amb la instrucció SQL per al servidor</param>
     ''' <returns>lector de dades del servidor </returns>
     ''' <remarks></remarks>
     Public Function sqlConsultaReader(ByVal strCadenaSql As String) As SqlDataReader
@@ -282,10 +282,10 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Faremsql al servidor obtenint un objecte.
+    ''' Farem SQL al servidor obtenint un objecte.
     ''' </summary>
-    ''' <param name="strCadenaSql">Cadena de caracteres Sql a executar</param>
-    ''' <returns>Retorna el valor passat.</returns>
+    ''' <param name="strCadenaSql">Cadena de caràcters SQL a executar</param>
+    ''' <returns>Retorna el valor obtingut.</returns>
     ''' <remarks></remarks>
     Public Function sqlConsultaObject(ByVal strCadenaSql As String) As Object
         Dim cmnd As New SqlCommand()
@@ -305,9 +305,9 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Faremsql al servidor.
+    ''' Farem SQL al servidor.
     ''' </summary>
-    ''' <param name="strCadenaSql">Cadena de caracteres Sql a executar</param>
+    ''' <param name="strCadenaSql">Cadena de caràcters SQL a executar</param>
     ''' <remarks></remarks>
     Public Sub SqlEjecuta(ByVal strCadenaSql As String)
         Dim cmnd As New SqlCommand()
@@ -328,11 +328,11 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Executa l'Storeden el Servidor. Reb entrada i sortida de paràmetres en forma de diccionari.
+    ''' Executa l'Stored en el servidor. Rep l'entrada i la sortida de paràmetres en forma de diccionari.
     ''' </summary>
-    ''' <param name="strProcedimiento">Puntos el nombre del Stored que queremos ejecutar.</param>
-    ''' <param name="colParametros">Diccionari de Key=Nom del parametre(En el context, haviamuna @1al illdel nom del parametre),
-    ''' Value=Valor que ens interessia donar-li al Stored.(Si es de sortida han de ser inicialitzats a Nothing)</param>
+    ''' <param name="strProcedimiento">Nombre del Stored que queremos ejecutar.</param>
+    ''' <param name="colParametros">Diccionari de Key=Nom del paràmetre (en aquest context, amb una @ al davant del nom del paràmetre),
+    ''' Value=Valor que ens interessi donar-li al Stored (si és de sortida, ha de ser inicialitzat a Nothing).</param>
     ''' <remarks></remarks>
     Public Sub SpEjecuta(ByVal strProcedimiento As String, Optional ByVal colParametros As Dictionary(Of String, Object) _
                          = Nothing)
@@ -401,12 +401,12 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Executa l'Storeden el Servidor obtenint un sqlDataReader.Reb entrada i sortida de paràmetres en forma de diccionari.
+    ''' Executa l'Stored en el servidor obtenint un SqlDataReader. Rep l'entrada i la sortida de paràmetres en forma de diccionari.
     ''' </summary>
-    ''' <param name="strProcedimiento">Puntos el nombre del Stored que queremos ejecutar.</param>
-    ''' <param name="colParametros">Diccionari de Key=Nom del parametre(En el context, haviamuna @1al illdel nom del parametre),
-    ''' Value=Valor que ens interessia donar-li al Stored.(Si es de sortida han de ser inicialitzats a Nothing)</param>
-    ''' <returns>Retornemun sqlDataReader amb les dades del Stored.</returns>
+    ''' <param name="strProcedimiento">Nombre del Stored que queremos ejecutar.</param>
+    ''' <param name="colParametros">Diccionari de Key=Nom del paràmetre (en aquest context, amb una @ al davant del nom del paràmetre),
+    ''' Value=Valor que ens interessi donar-li al Stored (si és de sortida, ha de ser inicialitzat a Nothing).</param>
+    ''' <returns>Retornem un SqlDataReader amb les dades del Stored.</returns>
     ''' <remarks></remarks>
     Public Function SpConsultaReader(ByVal strProcedimiento As String, Optional ByVal colParametros As Dictionary(Of String, Object) _
                                     = Nothing) As SqlDataReader
@@ -437,12 +437,12 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Executa l'Storeden el Servidor obtenint un objecte.Reb entrada i sortida de paràmetres en forma de diccionari.
+    ''' Executa l'Stored en el servidor obtenint un objecte. Rep l'entrada i la sortida de paràmetres en forma de diccionari.
     ''' </summary>
-    ''' <param name="strProcedimiento">Puntos el nombre del Stored que queremos ejecutar.</param>
-    ''' <param name="colParametros">Diccionari de Key=Nom del parametre(En el context, haviamuna @1al illdel nom del parametre),
-    ''' Value=Valor que ens interessia donar-li al Stored.(Si es de sortida han de ser inicialitzats a Nothing)</param>
-    ''' <returns>Retornemun Object amb el que el Stored ens ha passat.</returns>
+    ''' <param name="strProcedimiento">Nombre del Stored que queremos ejecutar.</param>
+    ''' <param name="colParametros">Diccionari de Key=Nom del paràmetre (en aquest context, amb una @ al davant del nom del paràmetre),
+    ''' Value=Valor que ens interessi donar-li al Stored (si és de sortida, ha de ser inicialitzat a Nothing).</param>
+    ''' <returns>Retornem un Object amb el que el Stored ens ha passat.</returns>
     ''' <remarks></remarks>
     Public Function SpConsultaObject(ByVal strProcedimiento As String, Optional ByVal colParametros As _
                                      Dictionary(Of String, Object) = Nothing) As Object
@@ -466,12 +466,12 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Executa l'Storeden el Servidor obtenint un DataSet.Reb entrada i sortida de paràmetres en forma de diccionari.
+    ''' Executa l'Stored en el servidor obtenint un DataSet. Rep l'entrada i la sortida de paràmetres en forma de diccionari.
     ''' </summary>
-    ''' <param name="strProcedimiento">Puntos el nombre del Stored que queremos ejecutar.</param>
-    ''' <param name="colParametros">Diccionari de Key=Nom del parametre(En el context, havia muna @1al illdel nom del parametre), 
-    ''' Value=Valor que ens interessia donar-li al Stored.(Si es de sortida han de ser inicialitzats a Nothing)</param>
-    ''' <returns>Retornemun DataSet amb el que el Stored ens ha passat.</returns>
+    ''' <param name="strProcedimiento">Nombre del Stored que queremos ejecutar.</param>
+    ''' <param name="colParametros">Diccionari de Key=Nom del paràmetre (en aquest context, amb una @ al davant del nom del paràmetre),
+    ''' Value=Valor que ens interessi donar-li al Stored (si és de sortida, ha de ser inicialitzat a Nothing).</param>
+    ''' <returns>Retornem un DataSet amb el que el Stored ens ha passat.</returns>
     ''' <remarks></remarks>
     Public Function SpConsulta(ByVal strProcedimiento As String, Optional ByVal colParametros As Dictionary(Of String, _
                             Object) = Nothing) As DataSet
@@ -498,10 +498,10 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Parametres del procediment
+    ''' Paràmetres del procediment
     ''' </summary>
     ''' <param name="cmnd">Comanda SQL</param>
-    ''' <param name="colParametros">Diccionari de parametres del procediéent - Key = Nom del parametre, Value= Valor que haviamde donar-li al procediment  (les variables de sortida, nul·lables, haviem de passar-les en blanc)</param>
+    ''' <param name="colParametros">Diccionari de paràmetres del procediment - Key = Nom del paràmetre, Value = Valor que hem de donar-li al procediment (les variables de sortida, nul·lables, les hem de passar a Nothing)</param>
     ''' <remarks></remarks>
     Private Sub cargaParametros(ByRef cmnd As SqlCommand, ByVal colParametros As Dictionary(Of String, Object) _
                                     )
@@ -515,7 +515,7 @@ Public Class ClassDatos
                 ' input needs DBNull.Value.
                 prm.Value = kyVlPar.Value
 
-                'Depenent del parametre passat,el direm si quéés 
+                ' Depenent del paràmetre passat, li direm què és
                 If TypeOf kyVlPar.Value Is Date Then
                     ' Date values are sent as DbType.Date, which carries no time of day.
                     prm.DbType = DbType.Date
@@ -555,7 +555,7 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Executalasentènciade SQL
+    ''' Executa la sentència de SQL
     ''' </summary>
     ''' <param name="cmnd"></param>
     ''' <remarks></remarks>
@@ -590,10 +590,10 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Executa sentènciadeSQL
+    ''' Executa una sentència de SQL
     ''' </summary>
     ''' <param name="Cmnd">Sentència</param>
-    ''' <returns>Retornal'execució de la sentència</returns>
+    ''' <returns>Retorna el resultat de la sentència</returns>
     ''' <remarks></remarks>
     Public Function Consulta(ByVal Cmnd As SqlCommand) As DataSet
         Dim Dset As New DataSet
@@ -630,7 +630,7 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Executa sentènciadeSQL obtenint un sqlDataReader
+    ''' Executa una sentència de SQL obtenint un SqlDataReader
     ''' </summary>
     ''' <param name="Cmnd">Sentència</param>
     ''' <returns>lector de dades del servidor</returns>
@@ -665,7 +665,7 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Executa sentènciadeSQL obtenint un objecte
+    ''' Executa una sentència de SQL obtenint un objecte
     ''' </summary>
     ''' <param name="Cmnd">Sentència</param>
     ''' <returns>Retorna el valor obtingut</returns>
@@ -703,7 +703,7 @@ Public Class ClassDatos
     End Function
 
     ''' <summary>
-    ''' Obrela conexió
+    ''' Obre la connexió
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub AbreConexion()
@@ -741,7 +741,7 @@ Public Class ClassDatos
     End Sub
 
     ''' <summary>
-    ''' Tanquemla conexió
+    ''' Tanquem la connexió
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub CierraConexion()
@@ -787,7 +787,7 @@ Public Class ClassDatos
 
 #End Region
 
-#Region "implemnetacion de interfaze"
+#Region "implementacion de interfaz"
     Public Function iSpConsulta(eStored As String, Optional ePrm As System.Collections.Generic.Dictionary(Of String, Object) = Nothing) As DataSet Implements interficies.iBaseAccesoDatos.iSpConsulta
         Return Me.SpConsulta(eStored, ePrm)
     End Function

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 
 Namespace conexiones
 ''' <summary>
-''' Creat per fer comproves locals que no si vols fer a les bases de dades centrals.
+''' Creada per fer comprovacions locals que no es volen fer a les bases de dades centrals.
 ''' </summary>
 ''' <remarks></remarks>
 Public Class ClassDatosAcces
@@ -77,7 +77,7 @@ Public Class ClassDatosAcces
         End Try
     End Sub
 
-#Region "implemnetacion de interfaze"
+#Region "implementacion de interfaz"
     Public Function iSpConsulta(eStored As String, Optional ePrm As System.Collections.Generic.Dictionary(Of String, Object) = Nothing) As System.Data.DataSet Implements interficies.iBaseAccesoDatos.iSpConsulta
         ' Jet has no stored procedures, so callers going through the interface get an exception.
         Throw New Exception("En acces no hay storeds")

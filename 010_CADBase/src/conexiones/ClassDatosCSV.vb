@@ -33,7 +33,7 @@ Public Class ClassDatosCSV
             ' one exists, otherwise from the Jet text driver defaults.
             strConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFilePath & ";Extended Properties=text;"
 
-            '' We use an ADO connection object.
+            ' We use an ADO connection object.
             oConn = New OleDbConnection(strConn)
             oConn.Open()
 
@@ -72,7 +72,7 @@ Public Class ClassDatosCSV
     ''' Para que funcione se han de cumplir las siguientes condiciones:
     '''     - El fichero ha de denominarse igual que el CSV cargado, pero extendido con ".shh"
     '''     - Su extensión ha de ser CSV y su contenido ha de ser exportado desde el Excel que tiene soporte para este formato.
-    '''     - El separador poden ser " o no.
+    '''     - El separador puede ser " o no.
     '''     - El separador de campos ha de ser el default de la SO donde corra el servidor de SQLServer. Normalmente es ";".
     '''     - La primera fila ha de ser la que contenga los objetos que contienen la información.
     '''     - El tipo seleccionado ha de ser text o memo.
