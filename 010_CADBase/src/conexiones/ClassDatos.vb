@@ -1,6 +1,4 @@
-Imports System.Data
 Imports System.Data.SqlClient
-Imports System.Data.DataSet
 Imports Microsoft.SqlServer.Server
 
 Namespace conexiones

@@ -1,4 +1,3 @@
-Imports System.Data
 Imports System.Data.OleDb
 
 Namespace conexiones
