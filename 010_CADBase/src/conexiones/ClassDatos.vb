@@ -777,9 +777,6 @@ Public Class ClassDatos
 
             strUsuario = ldatosConexion.usuario
 
-            ldatosConexion = Nothing
-
-
         End If
     End Sub
 
