@@ -64,9 +64,9 @@ Public Class ClassDatosAcces
             ' ExecuteNonQuery needs an open connection, unlike Fill above.
             MiConexion.Open()
 
-            Dim InfoAdapter As New OleDbCommand(eSql, MiConexion)
+            Dim InfoComando As New OleDbCommand(eSql, MiConexion)
 
-            InfoAdapter.ExecuteNonQuery()
+            InfoComando.ExecuteNonQuery()
 
         Catch ex As Exception
             Throw ex

@@ -108,7 +108,7 @@ Public Class ClassDatosMySql
 
 
     Public Function iSpConsulta(eStored As String, Optional ePrm As Generic.Dictionary(Of String, Object) = Nothing) As DataSet Implements interficies.iBaseAccesoDatos.iSpConsulta
-        Dim oTabla As New DataSet
+        Dim oDs As New DataSet
         Dim oAdapter As MySqlDataAdapter
         Dim oComand As MySqlCommand
         Dim oEntrada As Generic.KeyValuePair(Of String, Object)
@@ -130,13 +130,13 @@ Public Class ClassDatosMySql
 
             oAdapter = New MySqlDataAdapter(oComand)
             ' Fill adds one table for each result set the procedure returns.
-            oAdapter.Fill(oTabla)
+            oAdapter.Fill(oDs)
             Me.cierraConexion()
         Catch ex As Exception
             Throw ex
         End Try
 
-        Return oTabla
+        Return oDs
 
     End Function
 
@@ -162,7 +162,7 @@ Public Class ClassDatosMySql
     End Sub
     Public Function iSqlConsulta(eConsulta As String) As DataSet Implements interficies.iBaseAccesoDatos.iSqlConsulta
 
-        Dim oTabla As New DataSet
+        Dim oDs As New DataSet
         Try
             Dim oCommand As MySqlCommand
             Dim oAdapter As MySqlDataAdapter
@@ -170,13 +170,13 @@ Public Class ClassDatosMySql
             oCommand = Me.getCommand(eConsulta)
             oCommand.CommandType = Data.CommandType.Text
             oAdapter = New MySqlDataAdapter(oCommand)
-            oAdapter.Fill(oTabla)
+            oAdapter.Fill(oDs)
             Me.cierraConexion()
         Catch ex As Exception
             Throw ex
         End Try
 
-        Return oTabla
+        Return oDs
     End Function
 
     Public Sub iSqlEjecuta(eCadena As String) Implements interficies.iBaseAccesoDatos.iSqlEjecuta
