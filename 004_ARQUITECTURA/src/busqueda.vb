@@ -17,9 +17,9 @@ Public Class busqueda
     ''' </summary>
     Public procedimiento As Boolean = True
 
-    Public Sub iniciar(ByVal oCad As CAD.Base.interficies.iBaseAccesoDatos, ByVal procedimiento As String, ByVal eCampoClave As String)
+    Public Sub iniciar(ByVal oCad As CAD.Base.interficies.iBaseAccesoDatos, ByVal eProcedimiento As String, ByVal eCampoClave As String)
         objetoDatos = oCad
-        procedimientoConsulta = procedimiento
+        procedimientoConsulta = eProcedimiento
         campoClave = eCampoClave
     End Sub
 

@@ -203,13 +203,13 @@ Public Class gridEditable
     ''' </summary>
     Protected Overrides Sub OnCellEndEdit(ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Dim validacionOK As Boolean = True
-        Dim oC As DataGridViewCell
+        Dim celda As DataGridViewCell
 
-        oC = Me.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        celda = Me.Rows(e.RowIndex).Cells(e.ColumnIndex)
         If EditingControl Is Nothing Then
-            RaiseEvent pulsadoEnter(oC.OwningColumn.Name, oC.OwningRow, validacionOK, oC.Value)
+            RaiseEvent pulsadoEnter(celda.OwningColumn.Name, celda.OwningRow, validacionOK, celda.Value)
         Else
-            RaiseEvent pulsadoEnter(oC.OwningColumn.Name, oC.OwningRow, validacionOK, EditingControl.Text)
+            RaiseEvent pulsadoEnter(celda.OwningColumn.Name, celda.OwningRow, validacionOK, EditingControl.Text)
         End If
 
 
@@ -224,7 +224,7 @@ Public Class gridEditable
     Protected Overrides Function ProcessDialogKey(ByVal e As System.Windows.Forms.Keys) As Boolean
         Try
 
-            Dim enter As Boolean
+            Dim validacionOK As Boolean
             Dim celdaActual As DataGridViewCell
             Dim oAuxiliar As gridAuxiliar
             'Tecla ENTER. Es para comprobar filas obligatorias
@@ -245,13 +245,13 @@ Public Class gridEditable
                     End If
                     Exit Select
                 Case Keys.Enter
-                    enter = True
+                    validacionOK = True
                     If EditingControl Is Nothing Then
-                        RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, enter, CurrentCell.Value)
+                        RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, validacionOK, CurrentCell.Value)
                     Else
-                        RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, enter, EditingControl.Text)
+                        RaiseEvent pulsadoEnter(celdaActual.OwningColumn.Name, celdaActual.OwningRow, validacionOK, EditingControl.Text)
                     End If
-                    Return Not enter OrElse MyBase.ProcessDialogKey(e)
+                    Return Not validacionOK OrElse MyBase.ProcessDialogKey(e)
                 Case Keys.Delete
                     Dim borrar As Boolean = True
                     RaiseEvent borrandoLinea(CurrentRow, borrar)

@@ -82,9 +82,9 @@ Public Class gridParaEdicion
             If e.KeyCode = Windows.Forms.Keys.F3 Then
                 If vColumnasBusqueda.ContainsKey(vCelda.OwningColumn.Name) Then
                     Dim vFormBusqueda As New busqueda
-                    Dim vDatos As gridAuxiliar = vColumnasBusqueda.Item(vCelda.OwningColumn.Name)
-                    vFormBusqueda.iniciar(oCad, vDatos.storedBusqueda, vDatos.campoClave)
-                    vFormBusqueda.nombreParametro = vDatos.nombreParametro
+                    Dim vAuxiliar As gridAuxiliar = vColumnasBusqueda.Item(vCelda.OwningColumn.Name)
+                    vFormBusqueda.iniciar(oCad, vAuxiliar.storedBusqueda, vAuxiliar.campoClave)
+                    vFormBusqueda.nombreParametro = vAuxiliar.nombreParametro
                     vFormBusqueda.ShowDialog()
                     ' If the dialog is closed without a double-click, the cell keeps its value.
                     If vFormBusqueda.valorEncontrado Then

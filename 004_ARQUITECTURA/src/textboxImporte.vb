@@ -18,11 +18,11 @@ Public Class textboxImporte
             If ((value - Decimal.ToInt32(value)) * 100).ToString.Length < 2 Then
                 txtDecimales.Text = "00"
             Else
-                Dim val2 As Decimal = value
+                Dim valorAbsoluto As Decimal = value
                 ' The sign lives only in the integer box, so cents come from the absolute value:
                 ' -3.75 gives 75.
-                If val2 < 0 Then val2 *= -1
-                txtDecimales.Text = ((val2 - Decimal.ToInt32(val2)) * 100).ToString.Split(","c)(0)
+                If valorAbsoluto < 0 Then valorAbsoluto *= -1
+                txtDecimales.Text = ((valorAbsoluto - Decimal.ToInt32(valorAbsoluto)) * 100).ToString.Split(","c)(0)
                 ' Pads a single digit, so 0.05 shows "05".
                 txtDecimales_LostFocus(Nothing, Nothing)
             End If
