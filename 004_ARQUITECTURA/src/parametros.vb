@@ -4,7 +4,7 @@ Public Class parametros
 
     Public Sub New()
         oCad.Database = "VARIOS"
-        Dim oDs As DataSet = oCad.iSqlConsulta("SELECT * FROM PARAMETROS")
+        oCad.iSqlConsulta("SELECT * FROM PARAMETROS")
     End Sub
 
 End Class

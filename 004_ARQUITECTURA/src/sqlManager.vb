@@ -38,8 +38,7 @@ Public Class sqlManager
     End Function
 
     Private Function cpoTexto(ByVal eTexto As String) As String
-        Dim aux As String = eTexto.ToString.Replace("'", " ")
-        Return "'" & aux & "'"
+        Return "'" & eTexto.Replace("'", " ") & "'"
     End Function
 
     Private Function getCampo(ByVal eValor As Object, ByVal etipo As tipoDatos) As String

@@ -42,7 +42,7 @@ Public Class textboxImporte
         If e.KeyCode = Keys.Subtract Then
             e.SuppressKeyPress = True
             ' Prefixes the minus only when none is present yet.
-            If Not txtEntero.Text.ToString.Contains("-") Then
+            If Not txtEntero.Text.Contains("-") Then
 
                 txtEntero.Text = "-" & txtEntero.Text
                 ' Selecting the zero lets the next digit replace it.
