@@ -1,4 +1,3 @@
-Imports CAD.Base.conexiones
 Public Class sqlCampos
     Public nombreCampo As String
     Public tipoDato As tipoDatos
