@@ -163,7 +163,7 @@ Public Class gridEditable
     End Sub
 
     ''' <summary>
-    ''' Rowvalidando. 
+    ''' Validación de la fila.
     ''' Se comprueba si en campos obligatorios se ha introducido valor.
     ''' </summary>
     Protected Overrides Sub OnRowValidating(ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs)
