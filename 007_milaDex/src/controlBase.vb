@@ -6,8 +6,8 @@ Public Class controlBase
 
     Public oNegocio As claseBase
 
-    Public Event limpiearPantalla(ByVal origen As Integer)
-    Public Event informarBarraMensjae(ByVal eTexto As String)
+    Public Event limpiarPantalla(ByVal origen As Integer)
+    Public Event informarBarraMensaje(ByVal eTexto As String)
     Public Event validarCampos(ByVal eControl As Control, ByRef eValidar As Boolean, ByRef eMensaje As String)
 
     Private Sub controlBase_Load(sender As System.Object, _
@@ -31,7 +31,7 @@ Public Class controlBase
     Private Sub frmCtrl_informarBarraMensaje(ByVal eTexto As String) _
         Handles frmCtrl.informarBarraMensaje
 
-        RaiseEvent informarBarraMensjae(eTexto)
+        RaiseEvent informarBarraMensaje(eTexto)
 
     End Sub
 
@@ -39,7 +39,7 @@ Public Class controlBase
     Private Sub frmCtrl_limpiarPantalla(ByVal origen As Integer) _
         Handles frmCtrl.limpiarPantalla
 
-        RaiseEvent limpiearPantalla(origen)
+        RaiseEvent limpiarPantalla(origen)
     End Sub
 
     Private Sub frmCtrl_validaCampo(ByVal eCampo As Control, _

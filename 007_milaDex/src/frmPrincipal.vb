@@ -60,7 +60,7 @@ Public Class frmPrincipal
     End Sub
 #End Region
 
-    Private Sub cPrincipal_informarBarraMensaje(ByVal eTexto As String) Handles cPrincipal.informarBarraMensjae
+    Private Sub cPrincipal_informarBarraMensaje(ByVal eTexto As String) Handles cPrincipal.informarBarraMensaje
         Try
             cbarraAyuda.Text = eTexto
         Catch ex As Exception

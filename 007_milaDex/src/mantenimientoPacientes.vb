@@ -99,7 +99,7 @@ Public Class mantenimientoPacientes
     ''' The doctor box is bound to list 1 and the group box to list 2, and both are rebound on every
     ''' clear.
     ''' </summary>
-    Private Sub mantenimientoPacientes_limpiearPantalla(ByVal origen As Integer) Handles Me.limpiearPantalla
+    Private Sub mantenimientoPacientes_limpiarPantalla(ByVal origen As Integer) Handles Me.limpiarPantalla
         cActivo.Checked = True
 
         cDoctor.ValueMember = "TAB_ID"

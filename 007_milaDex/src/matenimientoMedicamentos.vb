@@ -43,7 +43,7 @@ Public Class matenimientoMedicamentos
     ''' Only origen 0 fills the form and colour lists; any other value leaves the current lists in
     ''' place.
     ''' </summary>
-    Private Sub matenimientoMedicamentos_limpiearPantalla(ByVal origen As Integer) Handles Me.limpiearPantalla
+    Private Sub matenimientoMedicamentos_limpiarPantalla(ByVal origen As Integer) Handles Me.limpiarPantalla
         Try
             If origen = 0 Then
                 Dim oNegocioTablasAux As New milaDex.negocio.tablasAuxiliaresCN()
