@@ -266,15 +266,15 @@ Public Class impresionEtiquetas
   End Sub
 
   Private Function obtienePacienteLista() As Integer
-    Dim idPSciente As Integer = 0
+    Dim idPaciente As Integer = 0
     If oGrdLista.Rows.Count > 0 Then
       ' Row 0 is removed once read, so each search result can be printed only once. The search
       ' must be run again to reprint. It is read and removed in the bound table, which the grid follows.
       Dim tabla As DataTable = oGrdLista.DataSource
-      idPSciente = tabla.Rows(0)("PAC_ID")
+      idPaciente = tabla.Rows(0)("PAC_ID")
       tabla.Rows.RemoveAt(0)
     End If
-    Return idPSciente
+    Return idPaciente
   End Function
 
 

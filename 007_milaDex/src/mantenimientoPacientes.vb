@@ -75,18 +75,18 @@ Public Class mantenimientoPacientes
 
         ' Only schedules for the calendar's selected day are loaded. Each one is kept only if
         ' validaFecha accepts that day from its start date, periodicity and number of days.
-        Dim lPosoligias As DataSet = mPosolojia.loadPorPaciente(mIdPaciente, cSeleccionFecha.SelectionStart)
+        Dim lPosologias As DataSet = mPosolojia.loadPorPaciente(mIdPaciente, cSeleccionFecha.SelectionStart)
         ' The list is cleared first, so changing the date replaces the schedules instead of
         ' appending to them. The old schedule controls are disposed.
         For lIndice As Integer = listaControles.Controls.Count - 1 To 0 Step -1
             listaControles.Controls(lIndice).Dispose()
         Next
         listaControles.Controls.Clear()
-        For Each lFila As DataRow In lPosoligias.Tables(0).Rows
+        For Each lFila As DataRow In lPosologias.Tables(0).Rows
             If mPosolojia.validaFecha(lFila("POS_FECHA_INI"), cSeleccionFecha.SelectionStart, lFila("POS_PERIODICIDAD"), lFila("POS_NUMERO_DIAS")) Then
                 Dim lControl As New posologiaDiaria
                 lControl.fechaInicial = cSeleccionFecha.SelectionStart
-                lControl.cargaDeseRow(lFila)
+                lControl.cargaDesdeRow(lFila)
                 ' Each schedule control can remove itself from the list by raising bajaPosolojia.
                 AddHandler lControl.bajaPosolojia, AddressOf bajaPosolojia
                 listaControles.Controls.Add(lControl)

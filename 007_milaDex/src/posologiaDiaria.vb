@@ -63,14 +63,14 @@ Public Class posologiaDiaria
             ds = mNegocio.load(eReg)
             ' Setting the id reloads every control from the database. The load must return at
             ' least one row, or Rows(0) throws.
-            cargaDeseRow(ds.Tables(0).Rows(0))
+            cargaDesdeRow(ds.Tables(0).Rows(0))
         End Set
     End Property
     Public Property idMedicamento As Integer
     ''' <summary>
     ''' carga en los controles la información que le llega en la fila
     ''' </summary>
-    Public Sub cargaDeseRow(ByVal eReg As DataRow)
+    Public Sub cargaDesdeRow(ByVal eReg As DataRow)
         Dim ds As DataSet
         ' Sets the field directly, because going through idPosolojia would reload this row and
         ' call this method again without end.
