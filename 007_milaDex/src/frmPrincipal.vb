@@ -9,9 +9,9 @@ Public Class frmPrincipal
 #Region "botones de maenimiento"
     Private Sub cBotonPacientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBotonPacientes.Click
         Try
-            Dim paci As New mantenimientoPacientes()
-            paci.gratuita = gratuita
-            cargaControl(paci)
+            Dim pacientes As New mantenimientoPacientes()
+            pacientes.gratuita = gratuita
+            cargaControl(pacientes)
         Catch ex As Exception
             MsgBox(ex.Message)
             general.errores.envioLog.envioEx(ex, "FRMPRINCIPAL.VB", True)
@@ -103,8 +103,8 @@ Public Class frmPrincipal
     Private Sub cBotonMedicamentos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBotonMedicamentos.Click
 
         Try
-            Dim farmacia As New matenimientoMedicamentos
-            cargaControl(farmacia)
+            Dim medicamentos As New matenimientoMedicamentos
+            cargaControl(medicamentos)
         Catch ex As Exception
             MsgBox(ex.Message)
             general.errores.envioLog.envioEx(ex, "FRMPRINCIPAL.VB", True)
@@ -284,9 +284,9 @@ Public Class frmPrincipal
     End Sub
 
     Private Sub AcercaDeMilaDexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeMilaDexToolStripMenuItem.Click
-        Dim cerca As New acercade
-        cerca.version = Label1.Text
-        cerca.ShowDialog()
+        Dim acerca As New acercade
+        acerca.version = Label1.Text
+        acerca.ShowDialog()
     End Sub
 
     Private Sub SolicitudPresupuestoinformaciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SolicitudPresupuestoinformaciónToolStripMenuItem.Click

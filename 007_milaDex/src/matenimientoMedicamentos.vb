@@ -168,22 +168,22 @@ Public Class matenimientoMedicamentos
 
     Private Sub cBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBorrar.Click
 
-        Dim oPosologiaEntidad As New milaDex.Entidades.medicamentosCE()
+        Dim oEntidad As New milaDex.Entidades.medicamentosCE()
         Dim oPosologiaNegocio As New milaDex.negocio.posologiaCN()
 
         Try
             ' Nothing happens when no medicine is loaded.
             If id <> 0 Then
                 Dim eResul As MsgBoxResult
-                oPosologiaEntidad.id = id
+                oEntidad.id = id
 
 
                 eResul = MsgBox("¿Está seguro que quiere borrar el medicamento? Esta acción eliminará también todas sus posologias ya creadas.", MsgBoxStyle.OkCancel)
                 If eResul = MsgBoxResult.Ok Then
                     ' Dosage schedules are deleted before the medicine, so if this call throws,
                     ' the medicine itself is not deleted.
-                    oPosologiaNegocio.deletePorMedicamento(oPosologiaEntidad.id)
-                    oNegocio.delete(oPosologiaEntidad)
+                    oPosologiaNegocio.deletePorMedicamento(oEntidad.id)
+                    oNegocio.delete(oEntidad)
 
                     MsgBox("Se ha borrado el medicamento correctamente.")
                     Me.frmCtrl.limpiaDatosPantalla(1)

@@ -3,7 +3,7 @@ Imports milaDex.Entidades
 Imports ARQUITECTURA
 Imports general.errores
 Public Class posologiaDiaria
-    Private mPosolojia As Integer = 0
+    Private mIdPosolojia As Integer = 0
     Private mNegocio As New posologiaCN
     Private oNegocio As New medicamentosCN
     Private mFechaInicial As Date
@@ -15,14 +15,14 @@ Public Class posologiaDiaria
     Public Property datosGrabados() As Boolean
         Get
             ' Any nonzero id counts as saved, including the -1 set below.
-            Return mPosolojia <> 0
+            Return mIdPosolojia <> 0
         End Get
         Set(ByVal value As Boolean)
             If value Then
                 ' -1 marks the control as saved without pointing at a real row.
-                mPosolojia = -1
+                mIdPosolojia = -1
             Else
-                mPosolojia = 0
+                mIdPosolojia = 0
             End If
         End Set
     End Property
@@ -53,10 +53,10 @@ Public Class posologiaDiaria
 
     Public Property idPosolojia() As Integer
         Get
-            Return mPosolojia
+            Return mIdPosolojia
         End Get
         Set(ByVal value As Integer)
-            mPosolojia = value
+            mIdPosolojia = value
             Dim ds As DataSet
             Dim eReg As New posologiaCE
             eReg.id = value
@@ -74,7 +74,7 @@ Public Class posologiaDiaria
         Dim ds As DataSet
         ' Sets the field directly, because going through idPosolojia would reload this row and
         ' call this method again without end.
-        mPosolojia = eReg("POS_ID")
+        mIdPosolojia = eReg("POS_ID")
         Me.idPaciente = eReg("PAC_ID")
         ds = oNegocio.load(New medicamentosCE(eReg("MED_ID")))
         cMedicamento.Text = ds.Tables(0).Rows(0).Item("MED_DESCRIPCION")
