@@ -71,7 +71,7 @@ Partial Class mantenimientoPacientes
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.oNombrePaciente = New System.Windows.Forms.Label()
         Me.cMasMedicamento = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
+        Me.cGrabarPosologias = New System.Windows.Forms.Button()
         Me.TableLayoutPanel4 = New System.Windows.Forms.TableLayoutPanel()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.cSeleccionFecha = New System.Windows.Forms.MonthCalendar()
@@ -595,7 +595,7 @@ Partial Class mantenimientoPacientes
         '
         Me.GroupBox3.Controls.Add(Me.oNombrePaciente)
         Me.GroupBox3.Controls.Add(Me.cMasMedicamento)
-        Me.GroupBox3.Controls.Add(Me.Button4)
+        Me.GroupBox3.Controls.Add(Me.cGrabarPosologias)
         Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox3.Location = New System.Drawing.Point(3, 3)
         Me.GroupBox3.Name = "GroupBox3"
@@ -622,15 +622,15 @@ Partial Class mantenimientoPacientes
         Me.cMasMedicamento.Text = "+"
         Me.cMasMedicamento.UseVisualStyleBackColor = True
         '
-        'Button4
+        'cGrabarPosologias
         '
-        Me.Button4.Enabled = False
-        Me.Button4.Image = CType(resources.GetObject("Button4.Image"), System.Drawing.Image)
-        Me.Button4.Location = New System.Drawing.Point(3, 11)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(37, 34)
-        Me.Button4.TabIndex = 0
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.cGrabarPosologias.Enabled = False
+        Me.cGrabarPosologias.Image = CType(resources.GetObject("cGrabarPosologias.Image"), System.Drawing.Image)
+        Me.cGrabarPosologias.Location = New System.Drawing.Point(3, 11)
+        Me.cGrabarPosologias.Name = "cGrabarPosologias"
+        Me.cGrabarPosologias.Size = New System.Drawing.Size(37, 34)
+        Me.cGrabarPosologias.TabIndex = 0
+        Me.cGrabarPosologias.UseVisualStyleBackColor = True
         '
         'TableLayoutPanel4
         '
@@ -744,7 +744,7 @@ Partial Class mantenimientoPacientes
     Friend WithEvents cBorrar As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents cGrabarPosologias As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents cSeleccionFecha As System.Windows.Forms.MonthCalendar

@@ -19,10 +19,10 @@ Public Class mantenimientoPacientes
             ' Zero means no patient is loaded: both schedule buttons are disabled and the fields
             ' are left as they are. Any other id reloads every field from that patient's row.
             If idPaciente = 0 Then
-                Button4.Enabled = False
+                cGrabarPosologias.Enabled = False
                 cMasMedicamento.Enabled = False
             Else
-                Button4.Enabled = True
+                cGrabarPosologias.Enabled = True
                 cMasMedicamento.Enabled = True
                 Dim lDatos As DataSet = mNegocio.loadPorId(value)
                 Dim lfila As DataRow = lDatos.Tables(0).Rows(0)
@@ -276,7 +276,7 @@ Public Class mantenimientoPacientes
         listaControles.Controls.Remove(oControl)
     End Sub
 
-    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
+    Private Sub cGrabarPosologias_Click(sender As System.Object, e As System.EventArgs) Handles cGrabarPosologias.Click
         Try
             ' Each valid schedule is saved and reports its own result. An incomplete one is
             ' skipped with a message, and the loop carries on.

@@ -126,7 +126,7 @@ Public Class pacientesTests
             buscar("sin", Sub() c(Of Button)(pos, "cBuscar").PerformClick())
             c(Of ComboBox)(pos, "cPeriodicidad").SelectedIndex = 0 ' Lunes
             c(Of NumericUpDown)(pos, "cMañana").Value = 1
-            c(Of Button)(p, "Button4").PerformClick()
+            c(Of Button)(p, "cGrabarPosologias").PerformClick()
             Dim cn As New posologiaCN
             Dim filas = Function() cn.objetoDatos.iSqlConsulta("select POS_FECHA_INI, POS_FECHA_FIN, POS_PERIODICIDAD, POS_CANT_NOCHE from POSOLOJIA order by POS_ID").Tables(0).Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(v) If(TypeOf v Is Date, CDate(v).ToString("yyyy-MM-dd"), CStr(v))))).ToArray()
             Assert.Equal({"2024-03-11 3000-01-01 L 0"}, filas())
@@ -134,10 +134,10 @@ Public Class pacientesTests
             pos = lista.Controls.OfType(Of milaDex.posologiaDiaria).Single()
             c(Of ComboBox)(pos, "cPeriodicidad").SelectedIndex = 8 ' Cada n dias
             c(Of TextBox)(pos, "cDias").Text = "2"
-            c(Of Button)(p, "Button4").PerformClick()
+            c(Of Button)(p, "cGrabarPosologias").PerformClick()
             Assert.Equal({"2024-03-11 2024-03-17 L 0", "2024-03-18 3000-01-01 P 0"}, filas())
             c(Of NumericUpDown)(pos, "cNoche").Value = 1
-            c(Of Button)(p, "Button4").PerformClick()
+            c(Of Button)(p, "cGrabarPosologias").PerformClick()
             Assert.Equal({"2024-03-11 2024-03-17 L 0", "2024-03-18 3000-01-01 P 1"}, filas())
             calendario.SetDate(#3/19/2024#)
             Assert.Empty(lista.Controls)
