@@ -21,16 +21,16 @@ Partial Class mantenimientoDoctores
     Private Sub InitializeComponent()
         Dim frmCtrlVnet1 As ARQUITECTURA.frmCtrlVnet = New ARQUITECTURA.frmCtrlVnet
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.oGrdDoctores = New System.Windows.Forms.DataGridView
         Me.ID = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.NOM = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.GroupBox1.SuspendLayout()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.oGrdDoctores, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.DataGridView1)
+        Me.GroupBox1.Controls.Add(Me.oGrdDoctores)
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox1.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
@@ -40,16 +40,16 @@ Partial Class mantenimientoDoctores
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Mantenimiento doctores"
         '
-        'DataGridView1
+        'oGrdDoctores
         '
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.NOM})
-        Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DataGridView1.Location = New System.Drawing.Point(3, 16)
-        Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(811, 627)
-        Me.DataGridView1.TabIndex = 0
+        Me.oGrdDoctores.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.oGrdDoctores.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.oGrdDoctores.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.NOM})
+        Me.oGrdDoctores.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.oGrdDoctores.Location = New System.Drawing.Point(3, 16)
+        Me.oGrdDoctores.Name = "oGrdDoctores"
+        Me.oGrdDoctores.Size = New System.Drawing.Size(811, 627)
+        Me.oGrdDoctores.TabIndex = 0
         '
         'ID
         '
@@ -72,12 +72,12 @@ Partial Class mantenimientoDoctores
         Me.Name = "mantenimientoDoctores"
         Me.Size = New System.Drawing.Size(817, 646)
         Me.GroupBox1.ResumeLayout(False)
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.oGrdDoctores, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents oGrdDoctores As System.Windows.Forms.DataGridView
     Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents NOM As System.Windows.Forms.DataGridViewTextBoxColumn
 

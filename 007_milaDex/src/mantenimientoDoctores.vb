@@ -3,25 +3,25 @@ Public Class mantenimientoDoctores
     Private Sub mantenimientoDoctores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.oNegocio = New negocio.tablasAuxiliaresCN
         With CType(Me.oNegocio, negocio.tablasAuxiliaresCN)
-            Me.DataGridView1.AutoGenerateColumns = False
-            Me.DataGridView1.DataSource = .listaId(1).Tables(0)
+            Me.oGrdDoctores.AutoGenerateColumns = False
+            Me.oGrdDoctores.DataSource = .listaId(1).Tables(0)
         End With
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
+    Private Sub oGrdDoctores_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles oGrdDoctores.CellEndEdit
         Try
             Dim oEntidad As New Entidades.tablasAuxiliaresCE
 
             ' Only rows with an ID value are saved. A row whose ID cell is Nothing is skipped
             ' without a message.
-            If Not Nothing Is Me.DataGridView1.Rows(e.RowIndex).Cells("ID").Value Then
-                oEntidad.id = Val(Me.DataGridView1.Rows(e.RowIndex).Cells("ID").Value.ToString)
-                oEntidad.descripcion = Me.DataGridView1.Rows(e.RowIndex).Cells("NOM").Value
+            If Not Nothing Is Me.oGrdDoctores.Rows(e.RowIndex).Cells("ID").Value Then
+                oEntidad.id = Val(Me.oGrdDoctores.Rows(e.RowIndex).Cells("ID").Value.ToString)
+                oEntidad.descripcion = Me.oGrdDoctores.Rows(e.RowIndex).Cells("NOM").Value
                 ' Type 1 matches the listaId(1) list the grid was loaded from.
                 oEntidad.tipo = 1
                 Me.oNegocio.actualiza(oEntidad)
                 ' A row added in the grid holds DBNull as ID, so it was inserted: it takes its new id.
-                If oEntidad.id = 0 Then Me.DataGridView1.Rows(e.RowIndex).Cells("ID").Value = CType(Me.oNegocio, negocio.tablasAuxiliaresCN).listaId(1).Tables(0).Compute("max(tab_id)", "")
+                If oEntidad.id = 0 Then Me.oGrdDoctores.Rows(e.RowIndex).Cells("ID").Value = CType(Me.oNegocio, negocio.tablasAuxiliaresCN).listaId(1).Tables(0).Compute("max(tab_id)", "")
                 MsgBox("Doctor actualizado")
             End If
 
@@ -31,7 +31,7 @@ Public Class mantenimientoDoctores
         End Try
     End Sub
 
-    Private Sub DataGridView1_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles DataGridView1.UserDeletingRow
+    Private Sub oGrdDoctores_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles oGrdDoctores.UserDeletingRow
         Try
             If MsgBox("Seguro que desea dar de baja el doctor " & e.Row.Cells("NOM").Value & "?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                 Dim oEntidad As New Entidades.tablasAuxiliaresCE
@@ -44,8 +44,8 @@ Public Class mantenimientoDoctores
                     ' The grid is rebound to a fresh list before refusing, and the exception is
                     ' caught below, which logs it and shows its message.
                     With CType(Me.oNegocio, negocio.tablasAuxiliaresCN)
-                        Me.DataGridView1.AutoGenerateColumns = False
-                        Me.DataGridView1.DataSource = .listaId(1).Tables(0)
+                        Me.oGrdDoctores.AutoGenerateColumns = False
+                        Me.oGrdDoctores.DataSource = .listaId(1).Tables(0)
                     End With
                     Throw New Exception("No se puede dar de baja, tiene pacientes asignados")
                 End If

@@ -14,7 +14,7 @@ Public Class mantenimientosTests
     <Fact>
     Public Sub doctorAnyadidoEnLaRejillaYBajaRehusadaConPacientes()
         Using f = Principal.abrir(), d As New Dialogos()
-            Dim g = Principal.miembro(Of DataGridView)(abre(f, "cBotonDoctores"), "DataGridView1")
+            Dim g = Principal.miembro(Of DataGridView)(abre(f, "cBotonDoctores"), "oGrdDoctores")
             ' Mono's grid shows one more empty row above a row added to its DataTable (no such row on Windows).
             For Each nombre In {"Dra. Puig", "Dra. Puig Soler"}
                 g.CurrentCell = If(g.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) "Dra. Puig".Equals(r.Cells("NOM").Value)), g.Rows(g.NewRowIndex)).Cells("NOM")
