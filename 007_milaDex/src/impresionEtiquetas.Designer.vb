@@ -39,10 +39,10 @@ Partial Class impresionEtiquetas
     Me.oChkPaciente = New System.Windows.Forms.CheckBox()
     Me.TableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
     Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-    Me.Button1 = New System.Windows.Forms.Button()
+    Me.oBtnImprimir = New System.Windows.Forms.Button()
     Me.oBtnBuscar = New System.Windows.Forms.Button()
     Me.GroupBox4 = New System.Windows.Forms.GroupBox()
-    Me.imprsionFichaEtiquetas = New System.Windows.Forms.CheckBox()
+    Me.oChkFichaEtiquetas = New System.Windows.Forms.CheckBox()
     Me.oGrdLista = New System.Windows.Forms.DataGridView()
     Me.PAC_ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
     Me.NOMBRE_COMPLETO = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -224,7 +224,7 @@ Partial Class impresionEtiquetas
     '
     Me.GroupBox3.Controls.Add(Me.etiquetaInicial)
     Me.GroupBox3.Controls.Add(Me.Label2)
-    Me.GroupBox3.Controls.Add(Me.Button1)
+    Me.GroupBox3.Controls.Add(Me.oBtnImprimir)
     Me.GroupBox3.Controls.Add(Me.oBtnBuscar)
     Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Fill
     Me.GroupBox3.Location = New System.Drawing.Point(3, 3)
@@ -233,14 +233,14 @@ Partial Class impresionEtiquetas
     Me.GroupBox3.TabIndex = 0
     Me.GroupBox3.TabStop = False
     '
-    'Button1
+    'oBtnImprimir
     '
-    Me.Button1.Location = New System.Drawing.Point(49, 8)
-    Me.Button1.Name = "Button1"
-    Me.Button1.Size = New System.Drawing.Size(75, 34)
-    Me.Button1.TabIndex = 5
-    Me.Button1.Text = "Imprimir"
-    Me.Button1.UseVisualStyleBackColor = True
+    Me.oBtnImprimir.Location = New System.Drawing.Point(49, 8)
+    Me.oBtnImprimir.Name = "oBtnImprimir"
+    Me.oBtnImprimir.Size = New System.Drawing.Size(75, 34)
+    Me.oBtnImprimir.TabIndex = 5
+    Me.oBtnImprimir.Text = "Imprimir"
+    Me.oBtnImprimir.UseVisualStyleBackColor = True
     '
     'oBtnBuscar
     '
@@ -253,7 +253,7 @@ Partial Class impresionEtiquetas
     '
     'GroupBox4
     '
-    Me.GroupBox4.Controls.Add(Me.imprsionFichaEtiquetas)
+    Me.GroupBox4.Controls.Add(Me.oChkFichaEtiquetas)
     Me.GroupBox4.Dock = System.Windows.Forms.DockStyle.Fill
     Me.GroupBox4.Location = New System.Drawing.Point(3, 53)
     Me.GroupBox4.Name = "GroupBox4"
@@ -261,17 +261,17 @@ Partial Class impresionEtiquetas
     Me.GroupBox4.TabIndex = 1
     Me.GroupBox4.TabStop = False
     '
-    'imprsionFichaEtiquetas
+    'oChkFichaEtiquetas
     '
-    Me.imprsionFichaEtiquetas.AutoSize = True
-    Me.imprsionFichaEtiquetas.Checked = True
-    Me.imprsionFichaEtiquetas.CheckState = System.Windows.Forms.CheckState.Checked
-    Me.imprsionFichaEtiquetas.Location = New System.Drawing.Point(16, 19)
-    Me.imprsionFichaEtiquetas.Name = "imprsionFichaEtiquetas"
-    Me.imprsionFichaEtiquetas.Size = New System.Drawing.Size(278, 18)
-    Me.imprsionFichaEtiquetas.TabIndex = 0
-    Me.imprsionFichaEtiquetas.Text = "Impresión hoja ayuda preparación SPD"
-    Me.imprsionFichaEtiquetas.UseVisualStyleBackColor = True
+    Me.oChkFichaEtiquetas.AutoSize = True
+    Me.oChkFichaEtiquetas.Checked = True
+    Me.oChkFichaEtiquetas.CheckState = System.Windows.Forms.CheckState.Checked
+    Me.oChkFichaEtiquetas.Location = New System.Drawing.Point(16, 19)
+    Me.oChkFichaEtiquetas.Name = "oChkFichaEtiquetas"
+    Me.oChkFichaEtiquetas.Size = New System.Drawing.Size(278, 18)
+    Me.oChkFichaEtiquetas.TabIndex = 0
+    Me.oChkFichaEtiquetas.Text = "Impresión hoja ayuda preparación SPD"
+    Me.oChkFichaEtiquetas.UseVisualStyleBackColor = True
     '
     'oGrdLista
     '
@@ -362,11 +362,11 @@ Partial Class impresionEtiquetas
   Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
   Friend WithEvents oBtnBuscar As System.Windows.Forms.Button
   Friend WithEvents etiquetas As System.Drawing.Printing.PrintDocument
-  Friend WithEvents Button1 As System.Windows.Forms.Button
+  Friend WithEvents oBtnImprimir As System.Windows.Forms.Button
   Friend WithEvents PAC_ID As System.Windows.Forms.DataGridViewTextBoxColumn
   Friend WithEvents NOMBRE_COMPLETO As System.Windows.Forms.DataGridViewTextBoxColumn
   Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
-  Friend WithEvents imprsionFichaEtiquetas As System.Windows.Forms.CheckBox
+  Friend WithEvents oChkFichaEtiquetas As System.Windows.Forms.CheckBox
   Friend WithEvents medicamentosDataTableBindingSource As System.Windows.Forms.BindingSource
   Friend WithEvents detallesDataTableBindingSource As System.Windows.Forms.BindingSource
   Friend WithEvents etiquetaInicial As System.Windows.Forms.NumericUpDown

@@ -141,7 +141,7 @@ Public Class impresionEtiquetas
           ' Printed below as a 10-digit number, e.g. 42 becomes "0000000042". The id is kept for a
           ' preparation sheet only when the checkbox is ticked.
           Dim idEtiqueta As Integer = prnNEtiqueta.actualizaSpd(prnPaciente, prnNPosolojia.fechaSpd(oDteFecha.Value))
-          If imprsionFichaEtiquetas.Checked Then prmListaEtiquetas.Add(idEtiqueta)
+          If oChkFichaEtiquetas.Checked Then prmListaEtiquetas.Add(idEtiqueta)
           prnDsPaciente = prnNPaciente.loadPorId(prnPaciente)
           prnDsPosolojia = prnNPosolojia.semana(prnPaciente, oDteFecha.Value)
           ' Reads DOC_ID from the first row, so loadPorId must return at least one row for the
@@ -278,7 +278,7 @@ Public Class impresionEtiquetas
   End Function
 
 
-  Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+  Private Sub oBtnImprimir_Click(sender As System.Object, e As System.EventArgs) Handles oBtnImprimir.Click
     Try
       If Me.oGrdLista.Rows.Count = 0 Then
         Exit Sub
@@ -300,7 +300,7 @@ Public Class impresionEtiquetas
       ' shown.
       etiquetas.Print()
 
-      If imprsionFichaEtiquetas.Checked Then
+      If oChkFichaEtiquetas.Checked Then
         MsgBox("Ha finalizado la impresión de etiquetas, coloque papel blanco para la ficha de las etiquetas. Aparecera una pantalla de impresión por etiqueta.")
         ' Each label id gets one modal dialog.
         For Each id As Integer In prmListaEtiquetas

@@ -35,7 +35,7 @@ Public Class etiquetasTests
                                    End Sub
             reloj.Start()
             etiquetas.PrintController = New PreviewPrintController()
-            Principal.miembro(Of Button)(c, "Button1").PerformClick()
+            Principal.miembro(Of Button)(c, "oBtnImprimir").PerformClick()
             Assert.Single(CType(etiquetas.PrintController, PreviewPrintController).GetPreviewPageInfo())
             Assert.Equal({"Ha finalizado la impresión de etiquetas, coloque papel blanco para la ficha de las etiquetas. Aparecera una pantalla de impresión por etiqueta."}, d.textos)
             Assert.Empty(lista.Rows)
@@ -52,7 +52,7 @@ Public Class etiquetasTests
             Principal.miembro(Of NumericUpDown)(c, "etiquetaInicial").Value = 4
             Principal.miembro(Of Button)(c, "oBtnBuscar").PerformClick()
             etiquetas.PrintController = New PreviewPrintController()
-            Principal.miembro(Of Button)(c, "Button1").PerformClick()
+            Principal.miembro(Of Button)(c, "oBtnImprimir").PerformClick()
             Dim paginas = CType(etiquetas.PrintController, PreviewPrintController).GetPreviewPageInfo()
             Assert.Equal(2, paginas.Length)
             ' The first page fills the last label to its end; the second prints nothing lower.
