@@ -39,7 +39,7 @@ Partial Class posologiaDiaria
         Me.Label5 = New System.Windows.Forms.Label()
         Me.cMañana = New System.Windows.Forms.NumericUpDown()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.cFechaINicio = New System.Windows.Forms.DateTimePicker()
+        Me.cFechaFin = New System.Windows.Forms.DateTimePicker()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
@@ -67,7 +67,7 @@ Partial Class posologiaDiaria
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.cMañana)
         Me.GroupBox1.Controls.Add(Me.Label4)
-        Me.GroupBox1.Controls.Add(Me.cFechaINicio)
+        Me.GroupBox1.Controls.Add(Me.cFechaFin)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Fill
@@ -231,14 +231,14 @@ Partial Class posologiaDiaria
         Me.Label4.TabIndex = 6
         Me.Label4.Text = "Mañana"
         '
-        'cFechaINicio
+        'cFechaFin
         '
-        Me.cFechaINicio.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.cFechaINicio.Location = New System.Drawing.Point(84, 45)
-        Me.cFechaINicio.Name = "cFechaINicio"
-        Me.cFechaINicio.Size = New System.Drawing.Size(91, 20)
-        Me.cFechaINicio.TabIndex = 3
-        Me.cFechaINicio.Value = New Date(3000, 1, 1, 0, 0, 0, 0)
+        Me.cFechaFin.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.cFechaFin.Location = New System.Drawing.Point(84, 45)
+        Me.cFechaFin.Name = "cFechaFin"
+        Me.cFechaFin.Size = New System.Drawing.Size(91, 20)
+        Me.cFechaFin.TabIndex = 3
+        Me.cFechaFin.Value = New Date(3000, 1, 1, 0, 0, 0, 0)
         '
         'Label2
         '
@@ -277,7 +277,7 @@ Partial Class posologiaDiaria
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cFechaINicio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cFechaFin As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cNoche As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label7 As System.Windows.Forms.Label

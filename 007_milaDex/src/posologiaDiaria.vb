@@ -104,8 +104,8 @@ Public Class posologiaDiaria
         cMedioDia.Value = eReg("POS_CANT_MEDIO")
         cTarde.Value = eReg("pos_CANT_TARDE")
         cNoche.Value = eReg("pos_cant_noche")
-        ' This picker holds the end date of the schedule ("Valido hasta"), not its start.
-        cFechaINicio.Value = eReg("POS_FECHA_fin")
+        ' This picker holds the end date of the schedule ("Valido hasta").
+        cFechaFin.Value = eReg("POS_FECHA_fin")
         ' "S" means kept out of the blister, so the box is unchecked.
         Select Case eReg("POS_FUERA_SPD")
             Case "S"
@@ -177,7 +177,7 @@ Public Class posologiaDiaria
                 ePosologia.cantMediodia = cMedioDia.Value
                 ePosologia.cantTarde = cTarde.Value
                 ePosologia.cantNoche = cNoche.Value
-                ePosologia.fechaFin = cFechaINicio.Value
+                ePosologia.fechaFin = cFechaFin.Value
                 If cIncluirBlister.Checked Then
                     ePosologia.fueraBlister = "N"
                 Else
@@ -331,7 +331,7 @@ Public Class posologiaDiaria
     ''' <summary>
     ''' One handler for every editable field, so any edit marks the schedule as unsaved.
     ''' </summary>
-    Private Sub cFechaINicio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cNoche.ValueChanged, cMedioDia.ValueChanged, cMañana.ValueChanged, cIncluirBlister.CheckedChanged, cFechaINicio.ValueChanged, cDias.TextChanged, cTarde.ValueChanged
+    Private Sub cFechaFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cNoche.ValueChanged, cMedioDia.ValueChanged, cMañana.ValueChanged, cIncluirBlister.CheckedChanged, cFechaFin.ValueChanged, cDias.TextChanged, cTarde.ValueChanged
         mPosolojiaGrabada = False
     End Sub
 End Class
