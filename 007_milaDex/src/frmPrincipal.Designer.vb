@@ -35,7 +35,7 @@ Partial Class frmPrincipal
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.cbarraAyuda = New System.Windows.Forms.Label
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.cVersion = New System.Windows.Forms.Label
         Me.cPrincipal = New milaDex.controlBase
         Me.CMENU_AUXILIAR = New System.Windows.Forms.MenuStrip
         Me.MantenimientosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -181,7 +181,7 @@ Partial Class frmPrincipal
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label1)
+        Me.GroupBox3.Controls.Add(Me.cVersion)
         Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox3.Location = New System.Drawing.Point(3, 534)
         Me.GroupBox3.Name = "GroupBox3"
@@ -189,15 +189,15 @@ Partial Class frmPrincipal
         Me.GroupBox3.TabIndex = 2
         Me.GroupBox3.TabStop = False
         '
-        'Label1
+        'cVersion
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(7, 10)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(70, 14)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "v 0.1.021"
+        Me.cVersion.AutoSize = True
+        Me.cVersion.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cVersion.Location = New System.Drawing.Point(7, 10)
+        Me.cVersion.Name = "cVersion"
+        Me.cVersion.Size = New System.Drawing.Size(70, 14)
+        Me.cVersion.TabIndex = 0
+        Me.cVersion.Text = "v 0.1.021"
         '
         'cPrincipal
         '
@@ -353,7 +353,7 @@ Partial Class frmPrincipal
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cVersion As System.Windows.Forms.Label
     Friend WithEvents cBotonMedicamentos As System.Windows.Forms.Button
     Friend WithEvents cbarraAyuda As System.Windows.Forms.Label
     Friend WithEvents cBotonConsultas As System.Windows.Forms.Button

@@ -285,7 +285,7 @@ Public Class frmPrincipal
 
     Private Sub AcercaDeMilaDexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeMilaDexToolStripMenuItem.Click
         Dim acerca As New acercade
-        acerca.version = Label1.Text
+        acerca.version = cVersion.Text
         acerca.ShowDialog()
     End Sub
 
