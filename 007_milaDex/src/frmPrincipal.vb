@@ -128,7 +128,6 @@ Public Class frmPrincipal
                 End If
                 Dim ftp As New Dalravik.Comunicaciones.FTPclient(My.Settings.servidorFTP, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 ftp.Download("data/miladex.mdb", carpeta & fichero, False)
-                ftp = Nothing
             End If
             GENERAL.SINGELTONE.PARAMETROS.MILADEX.instancia.baseDatos = carpeta & fichero
 

@@ -253,11 +253,9 @@ Public Class impresionEtiquetas
   End Sub
 
   Private Function getTopeEtiqueta() As Integer
-    Dim tope As Integer = 0
     ' This is the bottom limit of the current slot, 12 units above the next slot's top. For slot
     ' 1: 102 + 235 - 12 = 325.
-    tope = PRIMERA + (LONGITUDETIQUETA * prnPuntEtiqueta) - 12
-    Return tope
+    Return PRIMERA + (LONGITUDETIQUETA * prnPuntEtiqueta) - 12
   End Function
 
   Private Sub getEtiquetaPos()

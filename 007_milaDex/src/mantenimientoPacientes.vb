@@ -54,7 +54,6 @@ Public Class mantenimientoPacientes
                     cAgrupacion.SelectedItem = Nothing
                 End If
                 cNotas.Text = lfila("PAC_NOTAS")
-                lfila = Nothing
 
                 'rellenando las posologias
                 cargaPosolojias()

@@ -131,7 +131,6 @@ Public Class matenimientoMedicamentos
                             "ID")
             eBuscar.ShowDialog()
             If eBuscar.valorEncontrado Then
-                Dim oEntidad As New milaDex.Entidades.medicamentosCE()
                 ' Setting the property loads the record and enables Delete and Save.
                 idMedicamento = CInt(eBuscar.valorRetornado)
                 ' The loaded values are no unsaved changes.
