@@ -6,7 +6,7 @@ Public Class frmPrincipal
 
     Private gratuita As Boolean
     Private nivel As String
-#Region "botones de maenimiento"
+#Region "botones de mantenimiento"
     Private Sub cBotonPacientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBotonPacientes.Click
         Try
             Dim pacientes As New mantenimientoPacientes()

@@ -198,7 +198,7 @@ Public Class impresionEtiquetas
         End If
 
 
-        ' imprimos el componente del SPD de la tanda
+        ' imprimimos el componente del SPD de la tanda
         e.Graphics.DrawString(" * Contenido del SPD : ", prnFuenteTitulo, Brushes.Black, New PointF(POSICIONX, prnPosicionInicial))
         prnPosicionInicial += INTERLINEA
         For Each row As posolojia.detalleRow In prnDsPosolojia.detalle.Rows

@@ -139,7 +139,7 @@ Public Class posologiaDiaria
         End Try
     End Function
     ''' <summary>
-    ''' Gurda los cambios 
+    ''' Guarda los cambios
     ''' </summary>
     Public Function guardar() As Boolean
         Dim ePosologia As posologiaCE
@@ -198,7 +198,7 @@ Public Class posologiaDiaria
                         ' new one is inserted. A change from the old start date or earlier
                         ' overwrites the old row and keeps its start date.
                         If Me.fechaInicial > mAntPosolojia.fechaIni Then
-                            'Inserta una nuevap posología con fecha de inicio la indicada.
+                            'Inserta una nueva posología con fecha de inicio la indicada.
                             ePosologia.id = 0
                             ePosologia.fechaIni = mNegocio.decideDia(mFechaInicial, ePosologia.periodicidad)
                             'Actualiza la actual, poniendole fecha de fin a la fecha anterior a inicio
